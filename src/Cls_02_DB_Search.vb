@@ -1,0 +1,34 @@
+Friend Class Cls_02_DB_Search
+
+    Public Shared Sub DB_Search_High()
+        mySelect.CommandText = "Select MAX(s1_ID) from " & tx_Tab(1, 2)
+        myAdapter.SelectCommand = mySelect
+        ' There is no fallback here. On an empty table the DBNull result fails to convert, and the
+        ' exception reaches the caller.
+        int_MaxSearch_ID = mySelect.ExecuteScalar
+    End Sub
+
+    Public Shared Sub DB_Search_Delete(ByVal int_PosS As Integer, ByVal int_FID As Integer, ByVal str_SR1 As String)
+        str_Modul = "DB_Search_Delete"
+
+
+        ' Single quotes are doubled so the search text stays one SQL literal. Only entries
+        ' matching text, F_ID and position are removed.
+        str_Where = " delete * from " & tx_Tab(1, 2) & " where s1_Search = '" & Replace(str_SR1, "'", "''") & "' and s1_F_ID = " & int_FID.ToString & " and s1_Pos = " & int_PosS.ToString
+
+        mySelect.CommandText = str_Where
+        DB_Execute()
+
+    End Sub
+
+    Public Shared Sub DB_Search_InsertX()
+        str_Modul = "DB_Search_InsertX"
+
+
+        str_DB = str_DBS41 & str_DBS42
+        mySelect.CommandText = "insert into " & tx_Tab(1, 2) & str_DB
+        DB_Execute()
+
+    End Sub
+
+End Class

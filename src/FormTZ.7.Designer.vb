@@ -1,0 +1,66 @@
+Partial Class FormTZ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl_TZD_3_Druck As System.Windows.Forms.Label
+    Friend WithEvents lbl_TZD_4_StOrt As System.Windows.Forms.Label
+    Friend WithEvents lbl_TZD_3_StOrt As System.Windows.Forms.Label
+    Friend WithEvents lbl_TZD_4_StDat As System.Windows.Forms.Label
+    Friend WithEvents lbl_TZD_3_StDat As System.Windows.Forms.Label
+    Friend WithEvents lbl_TZD_4_Sonst As System.Windows.Forms.Label
+    Friend WithEvents lbl_TZD_3_Sonst As System.Windows.Forms.Label
+    Friend WithEvents PicDouble As System.Windows.Forms.TabPage
+    Friend WithEvents lbl_TZP_Alt As System.Windows.Forms.Label
+    Friend WithEvents pbx_TZP_PN2 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbx_TZP_PN1 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbx_TZP_PA2 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbx_TZP_PA1 As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_TZP_Neu As System.Windows.Forms.Label
+    Friend WithEvents bt_TZP_Cancel As System.Windows.Forms.Button
+    Friend WithEvents bt_TZP_OK As System.Windows.Forms.Button
+    Friend WithEvents bt_TZP_PA1 As System.Windows.Forms.Button
+    Friend WithEvents bt_TZP_PN2 As System.Windows.Forms.Button
+    Friend WithEvents bt_TZP_PN1 As System.Windows.Forms.Button
+    Friend WithEvents bt_TZP_PA2 As System.Windows.Forms.Button
+    Friend WithEvents bt_M_Control As System.Windows.Forms.Button
+    Friend WithEvents Statistik As System.Windows.Forms.TabPage
+    Friend WithEvents bt_M_Statistik As System.Windows.Forms.Button
+    Friend WithEvents lbx_Stat As System.Windows.Forms.ListBox
+    Friend WithEvents lbl_8_Header As System.Windows.Forms.Label
+    Friend WithEvents lbl_8_Titel As System.Windows.Forms.Label
+    Friend WithEvents bt_M_Plausi As System.Windows.Forms.Button
+    Friend WithEvents txt_11_info As System.Windows.Forms.TextBox
+    Friend WithEvents bt_M_Admin As System.Windows.Forms.Button
+    Friend WithEvents Admin As System.Windows.Forms.TabPage
+
+    Friend WithEvents tx_1_R1Dat_MM As System.Windows.Forms.TextBox
+    Friend WithEvents tx_1_R1Dat_TT As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_1_R2Text As System.Windows.Forms.Label
+    Friend WithEvents lbl_1_R1Text As System.Windows.Forms.Label
+    Friend WithEvents lbl_1_R2Dat As System.Windows.Forms.Label
+    Friend WithEvents lbl_1_R1Dat As System.Windows.Forms.Label
+    Friend WithEvents tx_1_R2Text As System.Windows.Forms.TextBox
+    Friend WithEvents tx_1_R1Text As System.Windows.Forms.TextBox
+    Friend WithEvents tx_1_R2Dat_Day As System.Windows.Forms.TextBox
+    Friend WithEvents tx_1_R1Dat_Day As System.Windows.Forms.TextBox
+    Friend WithEvents tx_1_R2Dat_JJ As System.Windows.Forms.TextBox
+    Friend WithEvents tx_1_R2Dat_MM As System.Windows.Forms.TextBox
+    Friend WithEvents tx_1_R1Dat_JJ As System.Windows.Forms.TextBox
+    Friend WithEvents tx_1_R2Dat_TT As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_TZD_4_ResText2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_TZD_3_ResText2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_TZD_4_ResText1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_TZD_3_ResText1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_TZD_4_R2Dat As System.Windows.Forms.Label
+    Friend WithEvents lbl_TZD_3_R2Dat As System.Windows.Forms.Label
+    Friend WithEvents lbl_TZD_4_R1Dat As System.Windows.Forms.Label
+    Friend WithEvents lbl_TZD_3_R1Dat As System.Windows.Forms.Label
+    Friend WithEvents lbl_4_R2DatJJ As System.Windows.Forms.Label
+    Friend WithEvents lbl_4_R2DatMM As System.Windows.Forms.Label
+    Friend WithEvents lbl_4_R2DatTT As System.Windows.Forms.Label
+    Friend WithEvents lbl_4_R1DatJJ As System.Windows.Forms.Label
+    Friend WithEvents lbl_4_R1DatMM As System.Windows.Forms.Label
+    Friend WithEvents lbl_4_R1DatTT As System.Windows.Forms.Label
+    Friend WithEvents tx_4_R2Dat_JJ_bis As System.Windows.Forms.TextBox
+    Friend WithEvents tx_4_R2Dat_JJ_von As System.Windows.Forms.TextBox
+    Friend WithEvents tx_4_R2Dat_MM_bis As System.Windows.Forms.TextBox
+End Class
