@@ -123,4 +123,96 @@ Partial Public Class FormTZ
 
     '--
 
+    Private Sub FormTZ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Ci = New CultureInfo("de-DE")
+        Thread.CurrentThread.CurrentCulture = Ci
+        Load_INI()
+        str_SysDat = dt.ToString("dd.MM.yyyy")
+        str_SysDat1 = dt.ToString("yyyyMMdd")
+        str_AktJahr = dt.Year.ToString
+        int_TabInd = 1
+        Open_DB()
+        If int_Total_Error = 1 Then
+            Close()
+            Exit Sub
+        End If
+        MaskPos()
+        StartPosition = FormStartPosition.Manual
+        Location = New Point(int_Mon_Pos_X, int_Mon_Pos_Y)
+        StatusAktuell_Geschlecht()
+        Stat_Datum.Text = str_SysDat
+        Stat_Zeit.Text = TimeString
+        Stat_Autor.Text = str_Copyright
+        Stat_Release.Text = str_Prog_Rel
+        Cls_02_DB_Bestand.Load_Bestand()
+        Navigation("0000")
+        If int_Merk_Info = 0 Then Grundmaske(int_Reg_Info) Else Grundmaske(int_Reg_Titel)
+    End Sub
+
+    Private Sub Hauptmenue()
+        Navigation("0000")
+        Grundmaske(int_Reg_Titel)
+    End Sub
+
+    ''' <summary>
+    ''' The Beleg page on all cards, read afresh; an empty table shows an empty mask.
+    ''' </summary>
+    Friend Sub Start_Beleg()
+        int_MenNr = 1
+        str_Men = "0010"
+        int_Merk_Sel = 0
+        int_Merk_Where = 0
+        int_Merk_First = 0
+        Navigation(str_Men)
+        DB_Tab_All()
+        If int_MaxPos > 0 Then
+            Blaett_Aktiv(b_Wahr)
+        Else
+            Mask_TZ_Clear()
+            gbx_0_Blaettern.Enabled = False
+        End If
+        bt_0_Aend.Enabled = int_MaxPos > 0
+        bt_0_Cancel.Enabled = int_MaxPos > 0
+        Grundmaske(int_Reg_Beleg)
+    End Sub
+
+    ''' <summary>
+    ''' The Bestand page on all holdings, read afresh; an empty table shows an empty mask.
+    ''' </summary>
+    Friend Sub Start_Bestand()
+        int_MenNr = 2
+        str_Men = "0020"
+        Navigation(str_Men)
+        Cls_02_DB_Bestand.Load_Bestand()
+        Cls_02_DB_Bestand.DB_Tab2_First()
+        Cls_02_DB_Bestand.DB_Grid2_View()
+        If int_MaxPos > 0 Then
+            Blaett_Aktiv(b_Wahr)
+        Else
+            Cls_20_View_Bestand.Mask_BS_Clear()
+            gbx_0_Blaettern.Enabled = False
+        End If
+        bt_0_Aend.Enabled = int_MaxPos > 0
+        bt_0_Cancel.Enabled = int_MaxPos > 0
+        Grundmaske(int_Reg_Bestand)
+    End Sub
+
+    Private Sub bt_I_OK_Click(sender As Object, e As EventArgs) Handles bt_I_OK.Click
+        If Not chb_I_01.Checked Then
+            int_Merk_Info = 1
+            DB_A0_UpdateMerker(int_Merk_Info)
+        End If
+        Hauptmenue()
+    End Sub
+
+    Private Sub bt_M_Return_Click(sender As Object, e As EventArgs) Handles bt_M_Return.Click
+        Hauptmenue()
+    End Sub
+
+    Private Sub bt_M_Ende_Click(sender As Object, e As EventArgs) Handles bt_M_Ende.Click
+        Parameter_Save()
+        Con.Close()
+        Close()
+    End Sub
+
 End Class
