@@ -3,9 +3,12 @@ Friend Class Cls_02_DB_Search
     Public Shared Sub DB_Search_High()
         mySelect.CommandText = "Select MAX(s1_ID) from " & tx_Tab(1, 2)
         myAdapter.SelectCommand = mySelect
-        ' There is no fallback here. On an empty table the DBNull result fails to convert, and the
-        ' exception reaches the caller.
-        int_MaxSearch_ID = mySelect.ExecuteScalar
+        Try
+            ' On an empty table MAX gives DBNull, the conversion fails and 0 is used instead.
+            int_MaxSearch_ID = mySelect.ExecuteScalar
+        Catch ex As Exception
+            int_MaxSearch_ID = 0
+        End Try
     End Sub
 
     Public Shared Sub DB_Search_Delete(ByVal int_PosS As Integer, ByVal int_FID As Integer, ByVal str_SR1 As String)

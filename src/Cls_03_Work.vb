@@ -188,6 +188,7 @@ Public Class Cls_03_Work
             ' Bilde einlesen
             '
             int_PicG = 0
+            int_Pic1 = 1
             With FormTZ
                 For int_i1 = 1 To 4
                     If System.IO.File.Exists(str_ViewP(int_i1)) Then
@@ -200,6 +201,7 @@ Public Class Cls_03_Work
                         If int_PicG = 0 Then
                             .pBX_1_TZ.Image = img_Help(int_i1)
                         End If
+                        img_Vis(int_PicG + 1) = img_Help(int_i1)
                         mFs.Close()
                         mFs.Dispose()
                         int_Pic11(int_i1) = 1

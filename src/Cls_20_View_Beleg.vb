@@ -479,7 +479,7 @@ Class Cls_20_View_Beleg
             ReDim tx_BKZ2(NumRecords)
             ReDim int_BKZ2(NumRecords)
             int_i6 = -1 'innitialisieren
-            int_AnzBestPos = 0
+            int_AnzBestPos = -1
         Else
             int_i6 = NumRecords - 1
             int_AnzBestPos = int_i6
@@ -563,6 +563,7 @@ Class Cls_20_View_Beleg
             str_ViewP(i) = str_ViewPath + str_PicName + str_img_End(i)
         Next
         int_PicG = 0
+        int_Pic1 = 1
         With FormTZ
             For i As Integer = 1 To 4
                 If File.Exists(str_ViewP(i)) Then

@@ -100,7 +100,7 @@ Public Class Cls_30_Daten_Beleg
       Cls_02_DB_Relation.DB_Relation_Insert()
       ' Mode 1 is passed when a relation is added; DatensatzBeleg_Delete passes 2 for each removed
       ' one.
-      Cls_02_DB_Bestand.DB_Bestand_Update(1, int_Def_BKZ)
+      Cls_02_DB_Bestand.DB_Bestand_Update(1, Aus4)
     End If
 
   End Sub
@@ -255,8 +255,8 @@ Public Class Cls_30_Daten_Beleg
     Next
     Cls_02_DB_Beleg.DB_Beleg_Delete()
 
-    ' Image slots 1 to int_PicG; File.Delete raises no error when a file is already gone.
-    For i = 1 To int_PicG
+    ' Image slots 1 to 4; File.Delete raises no error when a file is already gone.
+    For i = 1 To 4
       File.Delete(str_ViewP(i))
     Next
 
@@ -819,12 +819,12 @@ Public Class Cls_30_Daten_Beleg
       str_DBTZ42 += "', '"
 
       str_DBTZ42 += str_Search1 + "', '"
-      str_DBTZ42 += str_Search2 + "', '"
-      str_DBTZ42 += str_Search3 + "', '"
       str_DBTZ42 += str_Search12 + "', '"
       str_DBTZ42 += str_Search13 + "', '"
+      str_DBTZ42 += str_Search2 + "', '"
       str_DBTZ42 += str_Search22 + "', '"
       str_DBTZ42 += str_Search23 + "', '"
+      str_DBTZ42 += str_Search3 + "', '"
       str_DBTZ42 += str_Search32 + "', '"
       str_DBTZ42 += str_Search33 + "', '"
       str_DBTZ42 += int_SammelNR.ToString + "')"

@@ -215,4 +215,119 @@ Partial Public Class FormTZ
         Close()
     End Sub
 
+    Private Sub bt_M_Beleg_Click(sender As Object, e As EventArgs) Handles bt_M_Beleg.Click
+        Start_Beleg()
+    End Sub
+
+    ''' <summary>
+    ''' The position in the current set of the card str_Karte; it stays when the set lacks it.
+    ''' </summary>
+    Private Sub Karte_Zeigen(str_Karte As String)
+        For i As Integer = 0 To myDataView.Count - 1
+            If myDataView(i)("t4_ID").ToString = str_Karte Then int_Pos = i
+        Next
+        Blaett_Aktiv(b_Wahr)
+    End Sub
+
+    Private Sub Blaettern(sender As Object, e As EventArgs) Handles bt_BL_First.Click, bt_BL_Prev.Click, bt_BL_Next.Click, bt_BL_Last.Click
+        If sender Is bt_BL_First Then int_Pos = 0
+        If sender Is bt_BL_Prev Then int_Pos -= 1
+        If sender Is bt_BL_Next Then int_Pos += 1
+        If sender Is bt_BL_Last Then int_Pos = int_MaxPos - 1
+        Blaett_Aktiv(b_Wahr)
+    End Sub
+
+    ''' <summary>
+    ''' Pages through the scans of the card (img_Vis 1 to int_PicG) on the Beleg and Sammel pages.
+    ''' </summary>
+    Private Sub Bild_Blaettern(sender As Object, e As EventArgs) Handles bt_1_BL_Prev.Click, bt_1_BL_Next.Click, bt_12_BL_Prev.Click, bt_12_BL_Next.Click
+        If sender Is bt_1_BL_Prev Or sender Is bt_12_BL_Prev Then int_Pic1 -= 1 Else int_Pic1 += 1
+        Mask_Pic_Blaettern()
+        pBX_1_TZ.Image = img_Vis(int_Pic1)
+        PIC_12.Image = img_Vis(int_Pic1)
+        bt_1_BL_Prev.Enabled = int_Pic1 > 1
+        bt_1_BL_Next.Enabled = int_Pic1 < int_PicG
+        bt_12_BL_Prev.Enabled = bt_1_BL_Prev.Enabled
+        bt_12_BL_Next.Enabled = bt_1_BL_Next.Enabled
+    End Sub
+
+    ''' <summary>
+    ''' New (int_VerarbTyp 1) and change (2) open the mask of the page shown for input.
+    ''' </summary>
+    Private Sub Bearbeiten(sender As Object, e As EventArgs) Handles bt_0_New.Click, bt_0_Aend.Click
+        int_VerarbTyp = If(sender Is bt_0_New, 1, 2)
+        Butt_Bearb(b_Falsch)
+        gbx_0_Blaettern.Enabled = False
+        If int_MenNr = 2 Then
+            If int_VerarbTyp = 1 Then Cls_20_View_Bestand.Mask_BS_Clear()
+            Cls_20_View_Bestand.Mask_BS_Zeilen(b_Falsch)
+            bt_12_OK.Visible = True
+            bt_12_Cancel.Visible = True
+            Cls_30_Daten_Bestand.TabPosMaskBestand()
+        Else
+            str_Search1_Old = str_Search1 : str_Search12_Old = str_Search12 : str_Search13_Old = str_Search13
+            str_Search2_Old = str_Search2 : str_Search22_Old = str_Search22 : str_Search23_Old = str_Search23
+            str_Search3_Old = str_Search3 : str_Search32_Old = str_Search32 : str_Search33_Old = str_Search33
+            If int_VerarbTyp = 1 Then Mask_TZ_Clear()
+            Mask_TZ_Zeilen(b_Falsch)
+            bt_11_OK.Visible = True
+            bt_11_Cancel.Visible = True
+            TabPosMaskBeleg()
+        End If
+    End Sub
+
+    Private Sub bt_11_OK_Click(sender As Object, e As EventArgs) Handles bt_11_OK.Click
+        If int_VerarbTyp = 1 Then DatensatzBeleg_New() Else DatensatzBeleg_Update()
+        If bt_11_OK.Visible Or int_SammelNR > 0 Then Exit Sub
+        ' A new card is not in the set shown yet, so it is found by the ID it was stored under.
+        Dim str_Karte As String = If(int_VerarbTyp = 1, int_Max_ID.ToString, str_ID)
+        If int_MenNr = 1 Or int_MenNr = 8 Then
+            If int_Merk_Sel = 1 Then Auswahl_Erneuern(str_Karte)
+            int_Merk_First = 0
+            DB_Tab_All()
+        Else
+            Start_Beleg()
+        End If
+        Karte_Zeigen(str_Karte)
+    End Sub
+
+    ''' <summary>
+    ''' A selection is a copy in w4_Beleg_TZ, so a card saved while it is shown is copied again.
+    ''' </summary>
+    Private Sub Auswahl_Erneuern(str_Karte As String)
+        For Each str_Sql As String In {"delete from w4_Beleg_TZ where t4_ID = @p0", "insert into w4_Beleg_TZ select * from t4_Beleg_TZ where t4_ID = @p0"}
+            Dim cmd As New OleDbCommand(str_Sql, Con)
+            cmd.Parameters.AddWithValue("@p0", CInt(str_Karte))
+            cmd.ExecuteNonQuery()
+        Next
+    End Sub
+
+    Private Sub bt_11_Cancel_Click(sender As Object, e As EventArgs) Handles bt_11_Cancel.Click
+        bt_11_OK.Visible = False
+        bt_11_Cancel.Visible = False
+        If int_MaxPos > 0 And (int_MenNr = 1 Or int_MenNr = 8) Then
+            Blaett_Aktiv(b_Wahr)
+            Butt_Bearb(b_Wahr)
+        Else
+            Start_Beleg()
+        End If
+    End Sub
+
+    Private Sub bt_0_Cancel_Click(sender As Object, e As EventArgs) Handles bt_0_Cancel.Click
+        If MsgBox("Soll der Datensatz gelöscht werden?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, "Löschen") <> MsgBoxResult.Yes Then Exit Sub
+        If int_MenNr = 2 Then Cls_30_Daten_Bestand.DatensatzBestand_Delete() Else DatensatzBeleg_Delete()
+    End Sub
+
+    ''' <summary>
+    ''' Links the holding chosen in cbx_11_Best to the card shown, the way DatensatzBeleg_BestKZ
+    ''' links the default holding.
+    ''' </summary>
+    Private Sub cbx_11_Best_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cbx_11_Best.SelectionChangeCommitted
+        Dim str_Def As String = tx_Def_BKZ
+        tx_Def_BKZ = cbx_11_Best.SelectedItem.ToString
+        DatensatzBeleg_BestKZ()
+        tx_Def_BKZ = str_Def
+        Bestand_TZ()
+    End Sub
+
 End Class

@@ -63,6 +63,8 @@ Friend Module Programm
     Friend Function Starten(ParamArray str_Sql() As String) As FormTZ
         If Con.State = ConnectionState.Open Then Con.Close()
         QUABERA.My.MyProject.Forms.FormTZ = Nothing
+        ' Each start begins with the program-wide state of a new process.
+        GetType(Cls_00_Def).TypeInitializer.Invoke(Nothing, Nothing)
         Ordner = Path.Combine(Path.GetTempPath(), "NM-TZ-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(Ordner, "TZ_Scans"))
         Directory.CreateDirectory(Path.Combine(Ordner, "Work"))
@@ -73,6 +75,24 @@ Friend Module Programm
         f.Show()
         Application.DoEvents()
         Return f
+    End Function
+
+    ''' <summary>
+    ''' A click as the user makes it, also on the labels that serve as buttons.
+    ''' </summary>
+    Friend Sub Klicken(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' A small JPEG scan in the data folder, e.g. Scan("TZ_Scans", "Meier_Anna_19500310_a.jpg").
+    ''' </summary>
+    Friend Function Scan(str_Ordner As String, str_Name As String) As String
+        Dim str_Datei As String = Path.Combine(Ordner, str_Ordner, str_Name)
+        Using b As New Drawing.Bitmap(30, 40)
+            b.Save(str_Datei, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Return str_Datei
     End Function
 
     Friend Sub Ausfuehren(str_Sql As String)
