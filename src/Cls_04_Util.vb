@@ -168,6 +168,7 @@ Friend Class Cls_04_Util
     End Sub
 
     Public Shared Sub Grundmaske(int_Reg As Integer)
+        Cls_00_Def.int_Reg = int_Reg
         With FormTZ
             .Tab1.SelectedIndex = int_Reg
             .Tab1.Visible = True

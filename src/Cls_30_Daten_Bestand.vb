@@ -43,8 +43,8 @@ Public Class Cls_30_Daten_Bestand
 
         For i = 1 To int_AnzBest
             ' Only the first match counts, because setting i to the upper bound ends the loop.
-            ' With no match, Aus4 keeps its earlier value.
-            If str_NN = tx_BKZ1(i) Then
+            ' With no match, Aus4 keeps its earlier value. The code is looked up as it was loaded.
+            If vgl_Kurz = tx_BKZ1(i) Then
                 Aus4 = int_BKZ1(i)
                 i = int_AnzBest
             End If
@@ -76,13 +76,13 @@ Public Class Cls_30_Daten_Bestand
         Dim i As Integer
 
         ' Deleting is refused while the label shows a count above zero.
-        If FormTZ.lbl_2_Anz2.Text > 0 Then
+        If Val(FormTZ.lbl_2_Anz2.Text) > 0 Then
             MessageBox.Show("TZ vorhanden - kein Löschen erlaubt")
             Exit Sub
         End If
 
+        str_NN = FormTZ.tx_2_Kurz.Text
         For i = 1 To int_AnzBest
-            ' str_NN is not read from the form here. It holds whatever code was last stored in it.
             If str_NN = tx_BKZ1(i) Then
                 Aus4 = int_BKZ1(i)
                 i = int_AnzBest
@@ -152,7 +152,7 @@ Public Class Cls_30_Daten_Bestand
         With FormTZ
             If vgl_Kurz <> .tx_2_Kurz.Text Then
                 int_Merk_vgl = int_Merk_vgl + 1
-                str_UString = "b4_BestKZ = '" + Replace(.tx_2_Kurz.Text, "'", "''") + "'"
+                str_UString = "b4_BestKZ = '" + Replace(.tx_2_Kurz.Text, "'", "''") + "' "
             End If
 
             If vgl_Lang <> .tx_2_Lang.Text Then

@@ -220,11 +220,12 @@ Partial Public Class FormTZ
     End Sub
 
     ''' <summary>
-    ''' The position in the current set of the card str_Karte; it stays when the set lacks it.
+    ''' Shows the row of dv whose column str_Spalte holds str_Wert; the position stays when dv
+    ''' lacks it.
     ''' </summary>
-    Private Sub Karte_Zeigen(str_Karte As String)
-        For i As Integer = 0 To myDataView.Count - 1
-            If myDataView(i)("t4_ID").ToString = str_Karte Then int_Pos = i
+    Private Sub Zeigen(dv As DataView, str_Spalte As String, str_Wert As String)
+        For i As Integer = 0 To dv.Count - 1
+            If dv(i)(str_Spalte).ToString = str_Wert Then int_Pos = i
         Next
         Blaett_Aktiv(b_Wahr)
     End Sub
@@ -288,7 +289,7 @@ Partial Public Class FormTZ
         Else
             Start_Beleg()
         End If
-        Karte_Zeigen(str_Karte)
+        Zeigen(myDataView, "t4_ID", str_Karte)
     End Sub
 
     ''' <summary>
@@ -302,12 +303,16 @@ Partial Public Class FormTZ
         Next
     End Sub
 
-    Private Sub bt_11_Cancel_Click(sender As Object, e As EventArgs) Handles bt_11_Cancel.Click
+    Private Sub Abbrechen(sender As Object, e As EventArgs) Handles bt_11_Cancel.Click, bt_12_Cancel.Click
         bt_11_OK.Visible = False
         bt_11_Cancel.Visible = False
-        If int_MaxPos > 0 And (int_MenNr = 1 Or int_MenNr = 8) Then
+        bt_12_OK.Visible = False
+        bt_12_Cancel.Visible = False
+        If int_MaxPos > 0 And (int_MenNr = 1 Or int_MenNr = 2 Or int_MenNr = 8) Then
             Blaett_Aktiv(b_Wahr)
             Butt_Bearb(b_Wahr)
+        ElseIf int_MenNr = 2 Then
+            Start_Bestand()
         Else
             Start_Beleg()
         End If
@@ -328,6 +333,99 @@ Partial Public Class FormTZ
         DatensatzBeleg_BestKZ()
         tx_Def_BKZ = str_Def
         Bestand_TZ()
+    End Sub
+    Private Sub bt_M_Bestand_Click(sender As Object, e As EventArgs) Handles bt_M_Bestand.Click
+        Start_Bestand()
+    End Sub
+
+    Private Sub dgv_2_Bestand_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_2_Bestand.CellClick
+        If e.RowIndex < 0 Or bt_12_OK.Visible Then Exit Sub
+        int_Pos = e.RowIndex
+        Blaett_Aktiv(b_Wahr)
+    End Sub
+
+    Private Sub bt_12_OK_Click(sender As Object, e As EventArgs) Handles bt_12_OK.Click
+        If int_VerarbTyp = 1 Then
+            Cls_30_Daten_Bestand.DatensatzBestand_New()
+            If int_Find_Dup > 0 Then Exit Sub
+            Bestand_Zeigen(int_Max_ID.ToString)
+        Else
+            Cls_30_Daten_Bestand.DatensatzBestand_Update()
+            Bestand_Zeigen(str_ID)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The Bestand page read afresh, on the holding with the ID str_Best.
+    ''' </summary>
+    Private Sub Bestand_Zeigen(str_Best As String)
+        Start_Bestand()
+        If int_MaxPos > 0 Then Zeigen(bsDataView, "b4_ID", str_Best)
+    End Sub
+
+    Private Sub bt_12_Default_Click(sender As Object, e As EventArgs) Handles bt_12_Default.Click
+        tx_Def_BKZ = tx_2_Kurz.Text
+        int_Def_BKZ = Val(str_ID)
+        lbl_0_BestKZ.Text = tx_Def_BKZ
+        lbl_0_BestKZ.Visible = tx_Def_BKZ <> ""
+    End Sub
+
+    ''' <summary>
+    ''' Stores the number of cards linked to holding int_ID (r4_Beleg_TZ) in its b4_Anzahl and
+    ''' returns it.
+    ''' </summary>
+    Private Function Bestand_Zaehlen(int_ID As Integer) As Integer
+        Dim cmd As New OleDbCommand("select count(*) from r4_Beleg_TZ where r4_FK_b4 = @p0", Con)
+        cmd.Parameters.AddWithValue("@p0", int_ID)
+        Dim int_Anz As Integer = CInt(cmd.ExecuteScalar())
+        cmd = New OleDbCommand("update b4_Basis set b4_Anzahl = @p0 where b4_ID = @p1", Con)
+        cmd.Parameters.AddWithValue("@p0", int_Anz)
+        cmd.Parameters.AddWithValue("@p1", int_ID)
+        cmd.ExecuteNonQuery()
+        Return int_Anz
+    End Function
+
+    Private Sub bt_12_Aktuell_Click(sender As Object, e As EventArgs) Handles bt_12_Aktuell.Click
+        Dim str_Best As String = str_ID
+        Bestand_Zaehlen(CInt(str_Best))
+        Bestand_Zeigen(str_Best)
+    End Sub
+
+    Private Sub bt_12_Check_Click(sender As Object, e As EventArgs) Handles bt_12_Check.Click
+        Dim int_Korr As Integer = 0
+        Cls_02_DB_Bestand.Load_Bestand()
+        For i As Integer = 1 To int_AnzBest
+            If Bestand_Zaehlen(int_BKZ1(i)) <> int_BKZ1_A(i) Then int_Korr += 1
+        Next
+        MsgBox(int_AnzBest.ToString & " Bestände geprüft, " & int_Korr.ToString & " Anzahl(en) korrigiert", MsgBoxStyle.Information, "Bestandsprüfung")
+        Start_Bestand()
+    End Sub
+
+    ''' <summary>
+    ''' Prints the card shown, or on the Bestand page the list of all holdings, on the printer
+    ''' chosen in the print dialog.
+    ''' </summary>
+    Private Sub bt_0_Print_Click(sender As Object, e As EventArgs) Handles bt_0_Print.Click
+        prSettings.Document = myDoc
+        If prSettings.ShowDialog() <> DialogResult.OK Then Exit Sub
+        Dim seite As PrintPageEventHandler = AddressOf Cls_90_Print.Print_Dok_TZ
+        If int_MenNr = 2 Then
+            int_L1 = 1
+            int_PR1 = (int_AnzBest + 34) \ 35
+            seite = AddressOf Seite_Bestand
+        End If
+        AddHandler myDoc.PrintPage, seite
+        myDoc.Print()
+        RemoveHandler myDoc.PrintPage, seite
+    End Sub
+
+    ''' <summary>
+    ''' One page of the holdings list, 35 rows a page; int_L1 is the page number.
+    ''' </summary>
+    Private Sub Seite_Bestand(sender As Object, e As PrintPageEventArgs)
+        Cls_90_Print_Bestand.Print_Dok_BS(sender, e)
+        int_L1 += 1
+        e.HasMorePages = int_L1 <= int_PR1
     End Sub
 
 End Class

@@ -53,6 +53,8 @@ Friend Module Programm
             If f.GetType().Name = "MessageBoxForm" Then
                 Meldungen.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f).ToString())
                 f.DialogResult = Antwort
+            ElseIf f.Modal Then
+                f.DialogResult = DialogResult.OK
             End If
         Next
     End Sub
