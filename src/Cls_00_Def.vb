@@ -130,7 +130,7 @@ Friend Class Cls_00_Def
     Public Shared int_Merk_Monitor As Integer = 0
     Public Shared int_Merk_MonAkt As Integer = 0
     Public Shared int_Merk_Work As Integer = 0
-    Public Shared dbl_Zaehl As Double = -1
+    Public Shared dbl_Zaehl As Double = 0
     Public Shared int_Men1 As Integer = 0
     Public Shared int_Men2 As Integer = 0
     Public Shared int_Men3 As Integer = 0

@@ -204,7 +204,7 @@ Class Cls_02_DB_Beleg
             i_Tab2 = 2
         Else
             str_Where = " where t4_ID = "    'neu 4.0.1
-            If str_Where_Md <> "" Then str_Where = " where t1_Mandant = " & int_MdNr.ToString & " and t4_ID = "
+            If str_Where_Md <> "" Then str_Where = " where t4_Mandant = " & int_MdNr.ToString & " and t4_ID = "
             str_Order = " order by T4_ID"
             FormTZ.Stat_Sort.Text = "Sort: ID"
             ' ID mode: text that is not a number searches for ID 0.

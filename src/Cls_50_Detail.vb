@@ -627,7 +627,8 @@ Class Cls_50_Detail
             End If
         End With
         ' int_Merk_Where turns 1 only after str_Where1 holds the finished clause. It stays 0 while
-        ' the clause is being built.
+        ' the clause is being built. Without a condition there is no where clause.
+        If ptr_Filter_num = 0 Then Cls_00_Def.str_Filter = ""
         Cls_00_Def.str_Where1 = Cls_00_Def.str_Filter
         Cls_00_Def.int_Merk_Where = 1
     End Sub

@@ -169,9 +169,9 @@ Public Class Cls_60_Excel
                     str_PicName1 = str_PicName1 + str_Vor + "_"
                     str_PicName1 = str_PicName1 + str_EinSDatJ + str_EinSDatM + str_EinSDatT + "_a" + ".jpg"
 
-                    ' A collection number replaces the whole name, so 42 gives 000042a.jpg.
+                    ' A collection number replaces the whole name, so 42 gives 000042_a.jpg.
                     If int_Samm_Pic > 0 Then
-                        str_PicName1 = int_Samm_Pic.ToString("000000") + "a.jpg"
+                        str_PicName1 = int_Samm_Pic.ToString("000000") + "_a.jpg"
                     End If
 
                     str_ViewPath = str_KB01 + "/TZ_Scans/" + str_PicName1

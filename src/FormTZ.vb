@@ -163,6 +163,13 @@ Partial Public Class FormTZ
         int_Merk_Sel = 0
         int_Merk_Where = 0
         int_Merk_First = 0
+        int_Merk_bt_Search1 = 0
+        int_Merk_bt_Search2 = 0
+        int_Merk_Filter = 0
+        str_Ifind = "0000000"
+        bt_0_Search2.Image = img_search
+        gbx_Filter.ResetBackColor()
+        lbl_0_BestKZ.Text = tx_Def_BKZ
         Navigation(str_Men)
         DB_Tab_All()
         If int_MaxPos > 0 Then
@@ -426,6 +433,104 @@ Partial Public Class FormTZ
         Cls_90_Print_Bestand.Print_Dok_BS(sender, e)
         int_L1 += 1
         e.HasMorePages = int_L1 <= int_PR1
+    End Sub
+    ''' <summary>
+    ''' After a search: with no hits (int_Total_Error 1) all cards are shown again, else the first
+    ''' hit.
+    ''' </summary>
+    Private Sub Treffer_Zeigen()
+        If int_Total_Error = 1 Then
+            int_Total_Error = 0
+            Start_Beleg()
+        Else
+            Blaett_Aktiv(b_Wahr)
+            Grundmaske(int_Reg_Beleg)
+        End If
+    End Sub
+
+    Private Sub bt_0_Search2_Click(sender As Object, e As EventArgs) Handles bt_0_Search2.Click
+        If int_Merk_bt_Search2 = 1 Or tx_0_SName.Text = "" Then
+            Start_Beleg()
+            Exit Sub
+        End If
+        int_Merk_Num = If(IsNumeric(tx_0_SName.Text), 1, 0)
+        str_Search1 = If(int_Merk_Num = 1, tx_0_SName.Text, Cls_09_Koeln.KoelnKonvert(tx_0_SName.Text))
+        str_Ifind = str_Search1
+        int_Merk_Sel = 1
+        DB_Sel_All()
+        int_Merk_bt_Search2 = int_Merk_Sel
+        If int_Merk_Sel = 1 Then bt_0_Search2.Image = img_reload
+        Treffer_Zeigen()
+    End Sub
+
+    Private Sub cbx_0_BKZ_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cbx_0_BKZ.SelectionChangeCommitted
+        If int_Merk_bt_Search1 = 1 Then
+            Start_Beleg()
+            Exit Sub
+        End If
+        Aus4 = int_BKZ1(cbx_0_BKZ.SelectedIndex + 1)
+        Cls_50_Detail.Filter_BKZ_Where()
+        str_Search1 = tx_BKZ1(cbx_0_BKZ.SelectedIndex + 1)
+        int_Merk_Sel = 1
+        DB_Sel_BestKZ()
+        int_Merk_bt_Search1 = int_Merk_Sel
+        If int_Merk_Sel = 1 Then lbl_0_BestKZ.Text = str_Search1 & " - " & tx_BKZ1_L(cbx_0_BKZ.SelectedIndex + 1)
+        Treffer_Zeigen()
+    End Sub
+
+    Private Sub bt_0_Filter_Click(sender As Object, e As EventArgs) Handles bt_0_Filter.Click
+        If int_Merk_Filter = 1 Then
+            Start_Beleg()
+        Else
+            lbl_4_Plausi.Text = ""
+            Grundmaske(int_Reg_Detail)
+        End If
+    End Sub
+
+    Private Sub bt_4_Starten_Click(sender As Object, e As EventArgs) Handles bt_4_Starten.Click
+        ' Filter_Plausi leaves the flag as it is when every box is empty, so the page stays then.
+        int_Merk_Plausi = 1
+        Cls_50_Detail.Filter_Plausi()
+        If int_Merk_Plausi = 1 Then Exit Sub
+        Cls_50_Detail.Filter_Where()
+        DB_Sel_Filter()
+        int_Merk_Filter = int_Merk_Sel
+        Treffer_Zeigen()
+    End Sub
+
+    Private Sub bt_4_Cancel_Click(sender As Object, e As EventArgs) Handles bt_4_Cancel.Click
+        Grundmaske(int_Reg_Beleg)
+    End Sub
+
+    Private Sub bt_0_Tabelle_Click(sender As Object, e As EventArgs) Handles bt_0_Tabelle.Click
+        If Tab1.SelectedIndex = int_Reg_Tabelle Then
+            Grundmaske(int_Reg_Beleg)
+        Else
+            Grundmaske(int_Reg_Tabelle)
+            DB_Tab_All()
+        End If
+    End Sub
+
+    Private Sub dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv.CellClick
+        If e.RowIndex < 0 Then Exit Sub
+        Grundmaske(int_Reg_Beleg)
+        Zeigen(myDataView, "t4_ID", dgv.Rows(e.RowIndex).Cells("t4_ID").Value.ToString)
+    End Sub
+
+    ''' <summary>
+    ''' Paging follows the order of the column last sorted in the table.
+    ''' </summary>
+    Private Sub dgv_Sorted(sender As Object, e As EventArgs) Handles dgv.Sorted
+        myDataView.Sort = CType(CType(BindingContext(dgv.DataSource, dgv.DataMember), CurrencyManager).List, DataView).Sort
+        Dim b_Ab As Boolean = myDataView.Sort.EndsWith("DESC")
+        For i As Integer = 1 To 13
+            If tx_Sort(i, 0) = dgv.SortedColumn.Name Then str_Sort = tx_Sort(i, 1)
+        Next
+        Stat_Sort.Text = "Sort: " + str_Sort + "  " + If(b_Ab, str_PDown, str_PUp)
+    End Sub
+
+    Private Sub bt_0_Excel_Click(sender As Object, e As EventArgs) Handles bt_0_Excel.Click
+        Cls_60_Excel.Transfer_Excel()
     End Sub
 
 End Class
