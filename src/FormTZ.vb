@@ -158,8 +158,6 @@ Partial Public Class FormTZ
     ''' The Beleg page on all cards, read afresh; an empty table shows an empty mask.
     ''' </summary>
     Friend Sub Start_Beleg()
-        int_MenNr = 1
-        str_Men = "0010"
         int_Merk_Sel = 0
         int_Merk_Where = 0
         int_Merk_First = 0
@@ -170,7 +168,7 @@ Partial Public Class FormTZ
         bt_0_Search2.Image = img_search
         gbx_Filter.ResetBackColor()
         lbl_0_BestKZ.Text = tx_Def_BKZ
-        Navigation(str_Men)
+        Menue("0010")
         DB_Tab_All()
         If int_MaxPos > 0 Then
             Blaett_Aktiv(b_Wahr)
@@ -187,9 +185,7 @@ Partial Public Class FormTZ
     ''' The Bestand page on all holdings, read afresh; an empty table shows an empty mask.
     ''' </summary>
     Friend Sub Start_Bestand()
-        int_MenNr = 2
-        str_Men = "0020"
-        Navigation(str_Men)
+        Menue("0020")
         Cls_02_DB_Bestand.Load_Bestand()
         Cls_02_DB_Bestand.DB_Tab2_First()
         Cls_02_DB_Bestand.DB_Grid2_View()
@@ -531,6 +527,43 @@ Partial Public Class FormTZ
 
     Private Sub bt_0_Excel_Click(sender As Object, e As EventArgs) Handles bt_0_Excel.Click
         Cls_60_Excel.Transfer_Excel()
+    End Sub
+    ''' <summary>
+    ''' Switches to the menu with the four-character code str_Code; its middle two characters are
+    ''' the menu number int_MenNr.
+    ''' </summary>
+    Private Sub Menue(str_Code As String)
+        str_Men = str_Code
+        int_MenNr = CInt(Mid(str_Code, 2, 2))
+        Navigation(str_Men)
+    End Sub
+
+    Private Sub bt_M_Index_Click(sender As Object, e As EventArgs) Handles bt_M_Index.Click
+        Menue("0050")
+        bt_6_Start.Text = "Starten"
+        Grundmaske(int_Reg_KIndex)
+    End Sub
+
+    Private Sub bt_6_Start_Click(sender As Object, e As EventArgs) Handles bt_6_Start.Click
+        If bt_6_Start.Text = "Ende" Then Hauptmenue() Else Cls_09_Koeln.Update_Search()
+    End Sub
+
+    Private Sub bt_M_Statistik_Click(sender As Object, e As EventArgs) Handles bt_M_Statistik.Click
+        Menue("0070")
+        Grundmaske(int_Reg_Statistik)
+        Altersstatistik()
+    End Sub
+
+    Private Sub bt_M_Plausi_Click(sender As Object, e As EventArgs) Handles bt_M_Plausi.Click
+        int_Merk_Sel = 0
+        DB_Sel_Fehler()
+        If int_Total_Error = 1 Then
+            int_Total_Error = 0
+            Exit Sub
+        End If
+        Menue("0080")
+        Blaett_Aktiv(b_Wahr)
+        Grundmaske(int_Reg_Beleg)
     End Sub
 
 End Class
