@@ -74,10 +74,11 @@ Friend Class Cls_10_Mask
     ''' show only while int_Msk_Merk is 1.
     ''' </summary>
     Private Shared Sub Reserve(int_Nr As Integer, str_Zusatz As String, lbl_Text As Label, ParamArray ctl_Feld() As Control)
+        Dim b_Sichtbar As Boolean = int_Msk_Merk(int_Nr) = 1
         lbl_Text.Text = tx_Msk_Text(int_Nr) & str_Zusatz
-        lbl_Text.Visible = int_Msk_Merk(int_Nr) = 1
+        lbl_Text.Visible = b_Sichtbar
         For Each c As Control In ctl_Feld
-            c.Visible = lbl_Text.Visible
+            c.Visible = b_Sichtbar
         Next
     End Sub
 

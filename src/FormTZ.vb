@@ -565,5 +565,55 @@ Partial Public Class FormTZ
         Blaett_Aktiv(b_Wahr)
         Grundmaske(int_Reg_Beleg)
     End Sub
+    Private Sub bt_M_Admin_Click(sender As Object, e As EventArgs) Handles bt_M_Admin.Click
+        Menue("0090")
+        lbl_9_MandNr2.Text = int_MdNr.ToString("00")
+        Cls_02_DB_Mask.Load_Mask()
+        Grundmaske(int_Reg_Admin)
+    End Sub
+
+    ''' <summary>
+    ''' Stores client name and reserve fields and applies them to the Beleg mask, the filter page,
+    ''' the export columns and the duplicate comparison.
+    ''' </summary>
+    Private Sub bt_Ad_OK_Click(sender As Object, e As EventArgs) Handles bt_Ad_OK.Click
+        Cls_02_DB_Mask.DB_Mask_Update()
+        MaskPos_1()
+        MaskPos_4()
+        MaskPos_TZD()
+        Fill_ColArray()
+        Hauptmenue()
+    End Sub
+
+    Private Sub bt_Ad_Cancel_Click(sender As Object, e As EventArgs) Handles bt_Ad_Cancel.Click
+        Hauptmenue()
+    End Sub
+
+    Private Sub bt_M_Mon_Click(sender As Object, e As EventArgs) Handles bt_M_Mon.Click
+        Menue("0110")
+        rb_M1.Checked = int_Merk_Monitor <> 2 And int_Merk_Monitor <> 3
+        rb_M2.Checked = int_Merk_Monitor = 2
+        rb_M3.Checked = int_Merk_Monitor = 3
+        Grundmaske(int_Reg_Mon)
+    End Sub
+
+    Private Sub Monitor_Waehlen(sender As Object, e As EventArgs) Handles rb_M1.Click, rb_M2.Click, rb_M3.Click
+        int_Merk_Monitor = If(sender Is rb_M2, 2, If(sender Is rb_M3, 3, 1))
+        MaskPos()
+        Parameter_Save()
+    End Sub
+
+    ''' <summary>
+    ''' OK takes the folder of the checked path variant as data folder when it exists; both
+    ''' buttons return to the main menu.
+    ''' </summary>
+    Private Sub Pfad_Waehlen(sender As Object, e As EventArgs) Handles bt_9_OK.Click, bt_9_Cancel.Click
+        Dim rb_Pfad() As RadioButton = {rb_Pfad1, rb_Pfad2, rb_Pfad3, rb_Pfad4}
+        Dim tx_Pfad() As TextBox = {tx_Pfad1, tx_Pfad2, tx_Pfad3, tx_Pfad4}
+        For i As Integer = 0 To 3
+            If sender Is bt_9_OK AndAlso rb_Pfad(i).Checked AndAlso IO.Directory.Exists(tx_Pfad(i).Text) Then str_KB01 = tx_Pfad(i).Text
+        Next
+        Hauptmenue()
+    End Sub
 
 End Class
