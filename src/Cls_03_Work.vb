@@ -945,9 +945,9 @@ Public Class Cls_03_Work
                         End If
                     Next int_i4
                     ' Fewer than two underscores mean the name has too few parts, so the file goes
-                    ' to Work.
+                    ' to Work, unless it is the scan of a collection, named by its number.
                     If int_i1 < 2 Then
-                        Scan_to_Work()
+                        If Not IsNumeric(str_NN) Then Scan_to_Work()
                         int_i2 = 1
                     End If
                     If str_SD = "" Then

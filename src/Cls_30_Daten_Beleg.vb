@@ -67,6 +67,9 @@ Public Class Cls_30_Daten_Beleg
     ' With int_SammelNR above 0 the routine stops here and leaves navigation and the mask as they
     ' are; OK and Cancel are already hidden.
     If int_SammelNR > 0 Then Exit Sub
+    ' The set shown is read again, so that it holds the new card.
+    int_Merk_First = 0
+    Cls_02_DB_Beleg.DB_Tab_All()
     Cls_05_Navigation.Blaett_Aktiv(b_Wahr)
     Cls_05_Navigation.Butt_Bearb(b_Wahr)
 

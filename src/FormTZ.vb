@@ -145,6 +145,7 @@ Partial Public Class FormTZ
         Stat_Autor.Text = str_Copyright
         Stat_Release.Text = str_Prog_Rel
         Cls_02_DB_Bestand.Load_Bestand()
+        Dublette(b_Falsch)
         Navigation("0000")
         If int_Merk_Info = 0 Then Grundmaske(int_Reg_Info) Else Grundmaske(int_Reg_Titel)
     End Sub
@@ -614,6 +615,92 @@ Partial Public Class FormTZ
             If sender Is bt_9_OK AndAlso rb_Pfad(i).Checked AndAlso IO.Directory.Exists(tx_Pfad(i).Text) Then str_KB01 = tx_Pfad(i).Text
         Next
         Hauptmenue()
+    End Sub
+    ''' <summary>
+    ''' Imports the 1 to 4 scans of one card, or of a collection, chosen in Work.
+    ''' </summary>
+    Private Sub bt_M_Work_Click(sender As Object, e As EventArgs) Handles bt_M_Work.Click
+        Menue("0040")
+        int_VerarbTyp = 1
+        str_ID = "0"
+        dlgFileOpen.InitialDirectory = IO.Path.GetFullPath(str_KB01) & "\Work"
+        dlgFileOpen.Filter = "Scans (*.jpg)|*.jpg"
+        dlgFileOpen.Multiselect = True
+        FileList = New String() {}
+        If dlgFileOpen.ShowDialog() = DialogResult.OK Then FileList = dlgFileOpen.FileNames.Select(Function(d) d.Replace("/", "\")).ToArray()
+        Work_Beleg()
+        If int_Men2 = 12 Then Menue("0120")
+    End Sub
+
+    ''' <summary>
+    ''' Picture comparison: per side, the archived (PA) or the new copy (PN) is the one that stays.
+    ''' </summary>
+    Private Sub Seite_Waehlen(sender As Object, e As EventArgs) Handles bt_TZP_PA1.Click, bt_TZP_PA2.Click, bt_TZP_PA3.Click, bt_TZP_PA4.Click, bt_TZP_PN1.Click, bt_TZP_PN2.Click, bt_TZP_PN3.Click, bt_TZP_PN4.Click
+        Dim bt_A() As Button = {Nothing, bt_TZP_PA1, bt_TZP_PA2, bt_TZP_PA3, bt_TZP_PA4}
+        Dim bt_N() As Button = {Nothing, bt_TZP_PN1, bt_TZP_PN2, bt_TZP_PN3, bt_TZP_PN4}
+        For i As Integer = 1 To 4
+            If (sender Is bt_A(i) And int_Merk_Pic1a(i) = 1) Or (sender Is bt_N(i) And int_Merk_Pic1n(i) = 1) Then
+                int_Merk_Pic1ax(i) = If(sender Is bt_A(i), 1, 0)
+                int_Merk_Pic1nx(i) = 1 - int_Merk_Pic1ax(i)
+                bt_A(i).Text = If(int_Merk_Pic1ax(i) = 1, "Aktiv", "Inaktiv")
+                bt_A(i).BackColor = If(int_Merk_Pic1ax(i) = 1, col_Label_Aktiv, col_Label)
+                bt_N(i).Text = If(int_Merk_Pic1nx(i) = 1, "Aktiv", "Inaktiv")
+                bt_N(i).BackColor = If(int_Merk_Pic1nx(i) = 1, col_Label_Aktiv, col_Label)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Ja carries out the choice of sides, Nein changes no file; both return to the card.
+    ''' </summary>
+    Private Sub bt_TZP_OK_Click(sender As Object, e As EventArgs) Handles bt_TZP_OK.Click, bt_TZP_Cancel.Click
+        Dim str_Karte As String = str_ID
+        If sender Is bt_TZP_OK Then Bildwechsel()
+        Start_Beleg()
+        Zeigen(myDataView, "t4_ID", str_Karte)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the stored card beside the imported one (gbx_Double) while Dublette asks.
+    ''' </summary>
+    Private Sub bt_TZP_Dub_Click(sender As Object, e As EventArgs) Handles bt_TZP_Dub.Click
+        MaskPos_TZD()
+        Grundmaske(int_Reg_Beleg)
+        Dublette(b_Wahr)
+        Dublette(b_Falsch)
+        Grundmaske(int_Reg_PicDouble)
+    End Sub
+
+    Private Sub Bt_12_IO_Click(sender As Object, e As EventArgs) Handles Bt_12_IO.Click
+        If int_Merk_Sammel = 0 Then Sammel_Insert() Else Sammel_Einzel_Insert()
+    End Sub
+
+    Private Sub Bt_12_Add_Click(sender As Object, e As EventArgs) Handles Bt_12_Add.Click
+        Sammel_Einzel_Add()
+    End Sub
+
+    ''' <summary>
+    ''' Ends the collection: its scans go into TZ_Scans under the collection number.
+    ''' </summary>
+    Private Sub Bt_12_Ready_Click(sender As Object, e As EventArgs) Handles Bt_12_Ready.Click
+        Cls_40_Picture_Beleg.PictureBeleg_New()
+        int_SammelNR = 0
+        int_Merk_Sammel = 0
+        Start_Beleg()
+    End Sub
+
+    Private Sub bt_M_DB_Click(sender As Object, e As EventArgs) Handles bt_M_DB.Click
+        i_Tab = int_TabInd
+        i_Tab2 = 1
+        int_Merk_DBScan = 1
+        Cls_60_Excel.Transfer_Excel()
+    End Sub
+
+    Private Sub bt_M_Control_Click(sender As Object, e As EventArgs) Handles bt_M_Control.Click
+        If MsgBox("Scans ohne passenden Totenzettel werden nach Work verschoben - fortfahren?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, "Prüfen Scan-Bestand") <> MsgBoxResult.Yes Then Exit Sub
+        Menue("0060")
+        int_AnzI12 = 0
+        ScanCheck()
     End Sub
 
 End Class

@@ -8,7 +8,8 @@ Imports Mono.Data.Sqlite
 ''' <summary>
 ''' Runs the program as a user does: its form on one thread of its own, in a fresh folder with
 ''' FENDEDOR.ini and a database made from the shipped schema. Message boxes get the answer in
-''' Antwort, and their texts are kept in Meldungen.
+''' Antwort, and their texts are kept in Meldungen; other dialogs get OK, or Cancel while
+''' Dialog_Abbrechen is set.
 ''' </summary>
 Friend Module Programm
     Private ReadOnly Auftraege As New BlockingCollection(Of Action)
@@ -16,6 +17,7 @@ Friend Module Programm
     Friend Ordner As String
     Friend Antwort As DialogResult = DialogResult.Yes
     Friend ReadOnly Meldungen As New List(Of String)
+    Friend Dialog_Abbrechen As Boolean
 
     ''' <summary>
     ''' Runs a test on the program's thread; a failure there fails the test.
@@ -38,6 +40,7 @@ Friend Module Programm
                           Try
                               Meldungen.Clear()
                               Antwort = DialogResult.Yes
+                              Dialog_Abbrechen = False
                               aktion()
                           Catch ex As Exception
                               fehler = ex
@@ -54,7 +57,7 @@ Friend Module Programm
                 Meldungen.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f).ToString())
                 f.DialogResult = Antwort
             ElseIf f.Modal Then
-                f.DialogResult = DialogResult.OK
+                f.DialogResult = If(Dialog_Abbrechen, DialogResult.Cancel, DialogResult.OK)
             End If
         Next
     End Sub
@@ -66,6 +69,9 @@ Friend Module Programm
         If Con.State = ConnectionState.Open Then Con.Close()
         QUABERA.My.MyProject.Forms.FormTZ = Nothing
         ' Each start begins with the program-wide state of a new process.
+        For Each fld As Reflection.FieldInfo In GetType(Cls_00_Def).GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static)
+            fld.SetValue(Nothing, If(fld.FieldType.IsValueType, Activator.CreateInstance(fld.FieldType), Nothing))
+        Next
         GetType(Cls_00_Def).TypeInitializer.Invoke(Nothing, Nothing)
         Ordner = Path.Combine(Path.GetTempPath(), "NM-TZ-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(Ordner, "TZ_Scans"))
@@ -89,9 +95,9 @@ Friend Module Programm
     ''' <summary>
     ''' A small JPEG scan in the data folder, e.g. Scan("TZ_Scans", "Meier_Anna_19500310_a.jpg").
     ''' </summary>
-    Friend Function Scan(str_Ordner As String, str_Name As String) As String
+    Friend Function Scan(str_Ordner As String, str_Name As String, Optional int_Breite As Integer = 30) As String
         Dim str_Datei As String = Path.Combine(Ordner, str_Ordner, str_Name)
-        Using b As New Drawing.Bitmap(30, 40)
+        Using b As New Drawing.Bitmap(int_Breite, 40)
             b.Save(str_Datei, Drawing.Imaging.ImageFormat.Jpeg)
         End Using
         Return str_Datei
