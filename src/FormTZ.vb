@@ -187,6 +187,7 @@ Partial Public Class FormTZ
     ''' </summary>
     Friend Sub Start_Bestand()
         Menue("0020")
+        Grundmaske(int_Reg_Bestand)
         Cls_02_DB_Bestand.Load_Bestand()
         Cls_02_DB_Bestand.DB_Tab2_First()
         Cls_02_DB_Bestand.DB_Grid2_View()
@@ -198,7 +199,6 @@ Partial Public Class FormTZ
         End If
         bt_0_Aend.Enabled = int_MaxPos > 0
         bt_0_Cancel.Enabled = int_MaxPos > 0
-        Grundmaske(int_Reg_Bestand)
     End Sub
 
     Private Sub bt_I_OK_Click(sender As Object, e As EventArgs) Handles bt_I_OK.Click

@@ -13,6 +13,7 @@ Public Class Bestand_Test
                    f.bt_M_Bestand.PerformClick()
                    Assert.Equal(int_Reg_Bestand, f.Tab1.SelectedIndex)
                    Assert.Equal(3, f.dgv_2_Bestand.Rows.Count)
+                   Assert.Equal("Best-KZ", f.dgv_2_Bestand.Columns("b4_BestKZ").HeaderText)
                    Assert.Equal("A1", f.tx_2_Kurz.Text)
                    GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.dgv_2_Bestand, {New DataGridViewCellEventArgs(1, 2)})
                    Assert.Equal("Zeitung 1", f.tx_2_Lang.Text)
