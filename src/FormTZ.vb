@@ -209,7 +209,7 @@ Partial Public Class FormTZ
         Hauptmenue()
     End Sub
 
-    Private Sub bt_M_Return_Click(sender As Object, e As EventArgs) Handles bt_M_Return.Click
+    Private Sub bt_M_Return_Click(sender As Object, e As EventArgs) Handles bt_M_Return.Click, bt_Ad_Cancel.Click
         Hauptmenue()
     End Sub
 
@@ -338,6 +338,7 @@ Partial Public Class FormTZ
         tx_Def_BKZ = str_Def
         Bestand_TZ()
     End Sub
+
     Private Sub bt_M_Bestand_Click(sender As Object, e As EventArgs) Handles bt_M_Bestand.Click
         Start_Bestand()
     End Sub
@@ -431,6 +432,7 @@ Partial Public Class FormTZ
         int_L1 += 1
         e.HasMorePages = int_L1 <= int_PR1
     End Sub
+
     ''' <summary>
     ''' After a search: with no hits (int_Total_Error 1) all cards are shown again, else the first
     ''' hit.
@@ -529,6 +531,7 @@ Partial Public Class FormTZ
     Private Sub bt_0_Excel_Click(sender As Object, e As EventArgs) Handles bt_0_Excel.Click
         Cls_60_Excel.Transfer_Excel()
     End Sub
+
     ''' <summary>
     ''' Switches to the menu with the four-character code str_Code; its middle two characters are
     ''' the menu number int_MenNr.
@@ -566,6 +569,7 @@ Partial Public Class FormTZ
         Blaett_Aktiv(b_Wahr)
         Grundmaske(int_Reg_Beleg)
     End Sub
+
     Private Sub bt_M_Admin_Click(sender As Object, e As EventArgs) Handles bt_M_Admin.Click
         Menue("0090")
         lbl_9_MandNr2.Text = int_MdNr.ToString("00")
@@ -583,10 +587,6 @@ Partial Public Class FormTZ
         MaskPos_4()
         MaskPos_TZD()
         Fill_ColArray()
-        Hauptmenue()
-    End Sub
-
-    Private Sub bt_Ad_Cancel_Click(sender As Object, e As EventArgs) Handles bt_Ad_Cancel.Click
         Hauptmenue()
     End Sub
 
@@ -616,6 +616,7 @@ Partial Public Class FormTZ
         Next
         Hauptmenue()
     End Sub
+
     ''' <summary>
     ''' Imports the 1 to 4 scans of one card, or of a collection, chosen in Work.
     ''' </summary>
