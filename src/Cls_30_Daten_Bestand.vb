@@ -76,7 +76,7 @@ Public Class Cls_30_Daten_Bestand
         Dim i As Integer
 
         ' Deleting is refused while the label shows a count above zero.
-        If Val(FormTZ.lbl_2_Anz2.Text) > 0 Then
+        If FormTZ.lbl_2_Anz2.Text > 0 Then
             MessageBox.Show("TZ vorhanden - kein Löschen erlaubt")
             Exit Sub
         End If
