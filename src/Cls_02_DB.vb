@@ -34,6 +34,8 @@ Class Cls_02_DB
 
         DB_A0_System()
         DB_A1_System()
+        ' The export columns follow the reserve fields that DB_A1_System has just loaded.
+        Fill_ColArray()
 
         ' Runs after DB_A0_System because it compares the int_Merk_Upd value read there, and after
         ' DB_ID_Load because DB_Update_ColumnsNew walks dbl_Tab_ID.

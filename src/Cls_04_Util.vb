@@ -29,7 +29,6 @@ Friend Class Cls_04_Util
 
     Public Shared Sub Normierung()
         ' festlegen der Spaltenarry über Def und der falls nötigen anzupassenden Regeln
-        Fill_ColArray() ' Arry
         DB_Struktur()   'falsch angelegte Stammdatenbanken anpassen
 
         ' Normierung der Dtenbanktabellen je Db-Typ

@@ -183,8 +183,8 @@ Public Class Cls_09_Koeln
         For lg_Pos = 2 To lg_Len
             If Mid(str_Koeln1, lg_Pos, 1) <> Mid(str_Sel, lg_oPos, 1) Then
                 str_Sel = str_Sel & Mid(str_Koeln1, lg_Pos, 1)
+                lg_oPos = lg_oPos + 1
             End If
-            lg_oPos = lg_oPos + 1
         Next
 
         str_Koeln1 = str_Sel

@@ -480,6 +480,7 @@ Class Cls_20_View_Beleg
             ReDim int_BKZ2(NumRecords)
             int_i6 = -1 'innitialisieren
             int_AnzBestPos = -1
+            tx_Bestand = ""
         Else
             int_i6 = NumRecords - 1
             int_AnzBestPos = int_i6

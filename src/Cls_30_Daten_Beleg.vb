@@ -132,6 +132,8 @@ Public Class Cls_30_Daten_Beleg
     UpdateBeleg_Control()
     ' No field changed: nothing is written and no image is renamed.
     If int_Merk_vgl = 0 Then Exit Sub
+    ' DB_Einzel sets int_Samm_Pic anew, so the collection of the card shown is kept here.
+    Dim int_Samm As Integer = int_Samm_Pic
     Cls_02_DB_Beleg.DB_Einzel()
     If int_Find_Dup > 0 Then
       ' A duplicate that is this same record does not count; the update goes ahead.
@@ -181,6 +183,8 @@ Public Class Cls_30_Daten_Beleg
     If FormTZ.tx_1_GebName.Text <> "" Then str_PicName += FormTZ.tx_1_GebName.Text + "_"
     str_PicName += FormTZ.tx_1_Vorname.Text + "_"
     str_PicName += str_Dat1
+    ' A collection card's scans keep the collection's name, as in Picture_TZ.
+    If int_Samm > 0 Then str_PicName = int_Samm.ToString("000000")
 
     str_ViewPath = ""
     str_ViewPath = str_KB01 + "\TZ_Scans\"
@@ -258,10 +262,15 @@ Public Class Cls_30_Daten_Beleg
     Next
     Cls_02_DB_Beleg.DB_Beleg_Delete()
 
-    ' Image slots 1 to 4; File.Delete raises no error when a file is already gone.
-    For i = 1 To 4
-      File.Delete(str_ViewP(i))
-    Next
+    ' Image slots 1 to 4; File.Delete raises no error when a file is already gone. A collection's
+    ' scans stay while another card of the collection remains.
+    Dim cmd As New OleDb.OleDbCommand("select count(*) from " & tx_Tab(1, 1) & " where t4_Sammel = @p0", Con)
+    cmd.Parameters.AddWithValue("@p0", int_Samm_Pic)
+    If int_Samm_Pic = 0 OrElse CInt(cmd.ExecuteScalar()) = 0 Then
+      For i = 1 To 4
+        File.Delete(str_ViewP(i))
+      Next
+    End If
 
     Cls_02_DB.StatusAktuell_TZ()
     Cls_02_DB.StatusAktuell_Geschlecht()

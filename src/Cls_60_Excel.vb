@@ -6,6 +6,8 @@ Public Class Cls_60_Excel
     Public Shared Sub Transfer_Excel()
 
         Call Transfer_csv_Zellen()
+        ' Scan-check mode holds for one export only, also one that left early.
+        int_Merk_DBScan = 0
 
     End Sub
 
@@ -47,8 +49,7 @@ Public Class Cls_60_Excel
         mySelect.CommandText = "select count(*) from " & tx_Tab(i_Tab, i_Tab2)
         NumRecords = Cls_02_DB.GetNumberOfRecords(Con, tx_Tab(i_Tab, i_Tab2))
 
-        ' An empty table creates no file and no folder. This early exit also skips the reset of
-        ' int_Merk_DBScan at the end.
+        ' An empty table creates no file and no folder.
         If NumRecords = 0 Then
             Exit Sub
         End If

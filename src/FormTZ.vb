@@ -137,6 +137,7 @@ Partial Public Class FormTZ
             Exit Sub
         End If
         MaskPos()
+        MaskPos_1()
         StartPosition = FormStartPosition.Manual
         Location = New Point(int_Mon_Pos_X, int_Mon_Pos_Y)
         StatusAktuell_Geschlecht()
@@ -329,9 +330,10 @@ Partial Public Class FormTZ
 
     ''' <summary>
     ''' Links the holding chosen in cbx_11_Best to the card shown, the way DatensatzBeleg_BestKZ
-    ''' links the default holding.
+    ''' links the default holding; with no card shown nothing happens.
     ''' </summary>
     Private Sub cbx_11_Best_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cbx_11_Best.SelectionChangeCommitted
+        If int_MaxPos = 0 Then Exit Sub
         Dim str_Def As String = tx_Def_BKZ
         tx_Def_BKZ = cbx_11_Best.SelectedItem.ToString
         DatensatzBeleg_BestKZ()
@@ -474,6 +476,7 @@ Partial Public Class FormTZ
         DB_Sel_BestKZ()
         int_Merk_bt_Search1 = int_Merk_Sel
         If int_Merk_Sel = 1 Then lbl_0_BestKZ.Text = str_Search1 & " - " & tx_BKZ1_L(cbx_0_BKZ.SelectedIndex + 1)
+        lbl_0_BestKZ.Visible = lbl_0_BestKZ.Text <> ""
         Treffer_Zeigen()
     End Sub
 

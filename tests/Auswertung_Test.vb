@@ -6,20 +6,21 @@ Public Class Auswertung_Test
     <Fact>
     Public Sub Indexaufbau_schreibt_die_Suchschluessel_neu_und_die_Suche_findet_sie()
         Auf_UI(Sub()
-                   Dim f = Starten(Karten)
+                   Dim f = Starten(Karten & "; INSERT INTO t4_Beleg_TZ (t4_ID, t4_Mandant, t4_Name, t4_Geschlecht) VALUES (4, 1, 'Hoffmann', 'M')")
                    f.bt_M_Index.PerformClick()
                    Assert.Equal(int_Reg_KIndex, f.Tab1.SelectedIndex)
                    f.bt_6_Start.PerformClick()
                    Assert.Equal("Ende", f.bt_6_Start.Text)
                    Assert.Equal(Cls_09_Koeln.KoelnKonvert("Becker"), Wert("select t4_Name_Search_1 from t4_Beleg_TZ where t4_ID = 2"))
-                   Assert.Equal(3L, Wert("select count(*) from s4_Search"))
+                   Assert.Equal("0366", Wert("select t4_Name_Search_1 from t4_Beleg_TZ where t4_ID = 4"))
+                   Assert.Equal(4L, Wert("select count(*) from s4_Search"))
                    Assert.True(f.lbl_6_2X.Visible)
                    f.bt_6_Start.PerformClick()
                    Assert.Equal(int_Reg_Titel, f.Tab1.SelectedIndex)
                    f.bt_M_Beleg.PerformClick()
-                   f.tx_0_SName.Text = "Bekker"
+                   f.tx_0_SName.Text = "Hofmann"
                    f.bt_0_Search2.PerformClick()
-                   Assert.Equal("Becker", f.tx_1_Name.Text)
+                   Assert.Equal("Hoffmann", f.tx_1_Name.Text)
                    Assert.Equal("Selektiert: 1", f.Stat_AnzSel.Text)
                End Sub)
     End Sub

@@ -32,11 +32,14 @@ Public Class Beleg_Test
     <Fact>
     Public Sub Leere_Tabelle_zeigt_eine_leere_Maske()
         Auf_UI(Sub()
-                   Dim f = Starten()
+                   Dim f = Starten("INSERT INTO b4_Basis VALUES (1, 'B1', 'Buch 1', 0)")
                    f.bt_M_Beleg.PerformClick()
                    Assert.Equal(int_Reg_Beleg, f.Tab1.SelectedIndex)
                    Assert.Equal("", f.tx_1_Name.Text)
                    Assert.False(f.gbx_0_Blaettern.Enabled)
+                   f.cbx_11_Best.SelectedIndex = 0
+                   GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.cbx_11_Best, {EventArgs.Empty})
+                   Assert.Equal(0L, Wert("select count(*) from r4_Beleg_TZ"))
                End Sub)
     End Sub
 
@@ -143,6 +146,27 @@ Public Class Beleg_Test
                    Assert.Empty(Directory.GetFiles(Path.Combine(Ordner, "TZ_Scans")))
                    Assert.Equal("Anzahl TZ: 2", f.Stat_AnzBel.Text)
                    Assert.Equal(int_Reg_Beleg, f.Tab1.SelectedIndex)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Karte_einer_Sammlung_laesst_deren_Scans_bis_zur_letzten_Karte()
+        Auf_UI(Sub()
+                   Dim f = Starten("INSERT INTO t4_Beleg_TZ (t4_ID, t4_Mandant, t4_Name, t4_Vorname, t4_Geschlecht, t4_SDat_TT, t4_SDat_MM, t4_SDat_JJ, t4_Sammel) VALUES " &
+                                   "(1, 1, 'Zeller', 'Heinrich', 'M', 1, 2, 1917, 301), (2, 1, 'Zeller', 'Josef', 'M', 9, 9, 1917, 301)")
+                   Dim str_Scan As String = Scan("TZ_Scans", "000301_a.jpg")
+                   f.bt_M_Beleg.PerformClick()
+                   f.bt_BL_Next.PerformClick()
+                   f.bt_0_Aend.PerformClick()
+                   f.tx_1_Beruf.Text = "Bauer"
+                   f.bt_11_OK.PerformClick()
+                   Assert.Equal("Bauer", Wert("select t4_Beruf from t4_Beleg_TZ where t4_ID = 2"))
+                   Assert.Equal({str_Scan}, Directory.GetFiles(Path.Combine(Ordner, "TZ_Scans")))
+                   f.bt_0_Cancel.PerformClick()
+                   Assert.True(File.Exists(str_Scan))
+                   Assert.Equal(1, int_PicG)
+                   f.bt_0_Cancel.PerformClick()
+                   Assert.False(File.Exists(str_Scan))
                End Sub)
     End Sub
 

@@ -40,6 +40,9 @@ Public Class Verwaltung_Test
                    f.chk_9_Var1.Checked = False
                    f.bt_Ad_Cancel.PerformClick()
                    Assert.Equal(1L, Wert("select a1_Merk from a1_Mask where a1_ID = 1"))
+                   Starten("UPDATE a1_Mask SET a1_Merk = 1, a1_Text = 'Pfarrer' WHERE a1_ID = 3")
+                   Assert.Equal("Pfarrer", tx_t1_Col(27))
+                   Assert.Equal(1, int_ex_Col(27))
                End Sub)
     End Sub
 

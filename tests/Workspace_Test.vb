@@ -143,6 +143,14 @@ Public Class Workspace_Test
                    Dim str_Zeilen() As String = File.ReadAllLines(Directory.GetFiles(Path.Combine(Ordner, "Export"), "PrfScan-*.csv").Single())
                    Assert.Equal(2, str_Zeilen.Length)
                    Assert.Contains("""Ohne"";", str_Zeilen(1))
+                   File.Delete(Directory.GetFiles(Path.Combine(Ordner, "Export"), "PrfScan-*.csv").Single())
+                   Antwort = DialogResult.No
+                   f.bt_M_DB.PerformClick()
+                   Antwort = DialogResult.Yes
+                   f.bt_M_Beleg.PerformClick()
+                   f.bt_0_Excel.PerformClick()
+                   Assert.Equal(4, File.ReadAllLines(Directory.GetFiles(Path.Combine(Ordner, "Export"), "Exp-*.csv").Single()).Length)
+                   Assert.Empty(Directory.GetFiles(Path.Combine(Ordner, "Export"), "PrfScan-*.csv"))
                End Sub)
     End Sub
 
