@@ -461,6 +461,7 @@ Class Cls_02_DB
         ' column; a width of 25 is taken to mean that every column in DB_Update_Laenge was already
         ' widened.
         int_Len = dt_Schema.Rows(0).Item(2)
+        reader.Close()
 
         If int_Len = 25 Then
             Exit Sub
@@ -533,6 +534,12 @@ Class Cls_02_DB
 
         'Tabelle w4
         str_Updat = "ALTER TABLE w4_Beleg_TZ ALTER COLUMN t4_Name_Search_1 TEXT(25)"
+        mySelect.CommandText = str_Updat
+        mySelect.CommandType = CommandType.Text
+        DB_Execute()
+        int_Merk += Anzahl
+
+        str_Updat = "ALTER TABLE w4_Beleg_TZ ALTER COLUMN t4_Name_Search_12 TEXT(25)"
         mySelect.CommandText = str_Updat
         mySelect.CommandType = CommandType.Text
         DB_Execute()

@@ -339,13 +339,13 @@ Class Cls_02_DB_Beleg
                     .tx_1_GDat_TT.Text = int_Res.ToString("00")
                     str_OldD1 = .tx_1_GDat_TT.Text
                 End If
-                ' The month and year blocks reuse myNull from the day check. They are read only
-                ' when the day is not null and are not tested themselves.
+                myNull = IsDBNull(dataReader("t4_GDat_MM"))
                 If myNull = False Then
                     int_Res = Val(dataReader("t4_GDat_MM"))
                     .tx_1_GDat_MM.Text = int_Res.ToString("00")
                     str_OldM1 = .tx_1_GDat_MM.Text
                 End If
+                myNull = IsDBNull(dataReader("t4_GDat_JJ"))
                 If myNull = False Then
                     int_Res = Val(dataReader("t4_GDat_JJ"))
                     .tx_1_GDat_JJ.Text = int_Res.ToString("0000")
@@ -362,11 +362,13 @@ Class Cls_02_DB_Beleg
                     .tx_1_SDat_TT.Text = int_Res.ToString("00")
                     str_OldD2 = .tx_1_SDat_TT.Text
                 End If
+                myNull = IsDBNull(dataReader("t4_SDat_MM"))
                 If myNull = False Then
                     int_Res = Val(dataReader("t4_SDat_MM"))
                     .tx_1_SDat_MM.Text = int_Res.ToString("00")
                     str_OldM2 = .tx_1_SDat_MM.Text
                 End If
+                myNull = IsDBNull(dataReader("t4_SDat_JJ"))
                 If myNull = False Then
                     int_Res = Val(dataReader("t4_SDat_JJ"))
                     .tx_1_SDat_JJ.Text = int_Res.ToString("0000")

@@ -102,13 +102,13 @@ Friend Class Cls_02_DB_Mask
             int_Msk_Size(1) = 0
             int_Msk_Size(2) = 0
 
-            ' The text is compared as a number and capped at 50, so "80" becomes 50. Empty or
-            ' non-numeric text raises an exception.
-            If .tx_9_Size3.Text > 50 Then .tx_9_Size3.Text = 50
-            If .tx_9_Size4.Text > 50 Then .tx_9_Size4.Text = 50
+            ' The text is read as a number and capped at 50, so "80" becomes 50. Empty or
+            ' non-numeric text counts as 0.
+            If Val(.tx_9_Size3.Text) > 50 Then .tx_9_Size3.Text = 50
+            If Val(.tx_9_Size4.Text) > 50 Then .tx_9_Size4.Text = 50
 
-            int_Msk_Size(3) = .tx_9_Size3.Text
-            int_Msk_Size(4) = .tx_9_Size4.Text
+            int_Msk_Size(3) = Val(.tx_9_Size3.Text)
+            int_Msk_Size(4) = Val(.tx_9_Size4.Text)
         End With
 
     End Sub

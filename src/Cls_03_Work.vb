@@ -81,10 +81,18 @@ Public Class Cls_03_Work
                 int_i4 = int_i4 - 1
             Loop
             '
+            ' The prefix includes the folder. Sides a to d must therefore sit in the same folder
+            ' as the last selected file and share its base name.
+            If str_ViewP(1) > "" Then
+                If Mid(str_ViewP(0), 1, int_i3) <> Mid(str_ViewP(1), 1, int_i3) Then
+                    MsgBox("Auswahldateien passen nicht zusammen! " &
+                           str_ViewP(0) & " " & str_ViewP(1),
+                           MsgBoxStyle.Information)
+                    Exit Sub
+                End If
+            End If
+            '
             If str_ViewP(2) > "" Then
-                ' The prefix includes the folder. Sides b to d must therefore sit in the same
-                ' folder as the last selected file and share its base name. Slot 1 is not
-                ' compared.
                 If Mid(str_ViewP(0), 1, int_i3) <> Mid(str_ViewP(2), 1, int_i3) Then
                     MsgBox("Auswahldateien passen nicht zusammen! " &
                            str_ViewP(0) & " " & str_ViewP(2),
@@ -852,9 +860,9 @@ Public Class Cls_03_Work
                                                 System.IO.FileMode.Open,
                                                 System.IO.FileAccess.Read)
             .pbx_Help.Image = Image.FromStream(mFs)
-            ' These are the image resolution values, rounded to whole numbers.
-            HRES = .pbx_Help.Image.HorizontalResolution
-            VRES = .pbx_Help.Image.VerticalResolution
+            ' These are the image's width and height in pixels.
+            HRES = .pbx_Help.Image.Width
+            VRES = .pbx_Help.Image.Height
             '
             lenght = My.Computer.FileSystem.GetFileInfo(str_ViewHelp).Length()
             ' Example: 2560 bytes give 2.5 and are shown as "2.5". 153600 bytes show as "150".

@@ -10,7 +10,7 @@ Friend Class Cls_04_Util
         str_INI = "FENDEDOR.ini"
         Try
             ' Einlesen der INI-Datei
-            Dim myfile As New FileStream(str_INI, FileMode.Open)
+            Dim myfile As New FileStream(str_INI, FileMode.Open, FileAccess.Read)
             Dim mystream As New StreamReader(myfile)
             While Not mystream.Peek() = -1
                 Dim inzeile As String = mystream.ReadLine()
@@ -267,12 +267,13 @@ Friend Class Cls_04_Util
         Dim str_OldDa1 As String
         Dim str_OldDa2 As String
         Do While myReader1.Read() ' Record Reader
-            ' Flags and date fields are shared, so they are reset for each row; otherwise a null
-            ' column would keep the previous row's value.
+            ' Flags, date fields and names are reset for each row; otherwise a null column would
+            ' keep the previous row's value.
             int_FGdat = 0 ' Geb.Dat. Flag
             int_FSdat = 0 ' Ster.Dat. Flag
             str_OldD1 = "" : str_OldM1 = "" : str_OldY1 = ""
             str_OldD2 = "" : str_OldM2 = "" : str_OldY2 = ""
+            str_NN1 = "" : str_VN1 = ""
 
             dblmax = myReader1(0) ' Max_ID
             myNull = IsDBNull(myReader1(2))

@@ -461,7 +461,7 @@ Public Class Cls_09_Koeln
         Cls_00_Def.mySelect.CommandText = "delete * from s4_Search"
         DB_Execute()
 
-        Fortschritt(dbl_Anz_Up1)
+        Fortschritt(dblmax)
         ' Search row IDs restart at 1 because the table was just emptied, and SearchBuild raises
         ' the ID after each insert.
         dbl_ID = 1

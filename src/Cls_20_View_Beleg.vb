@@ -700,8 +700,8 @@ Class Cls_20_View_Beleg
         Next
         With FormTZ
             .rtx_1_Sonstiges.ReadOnly = b_Funk
-            .lbx_Bestand1.Enabled = b_Funk
-            .cbx_11_Best.Enabled = b_Funk
+            .lbx_Bestand1.Enabled = Not b_Funk
+            .cbx_11_Best.Enabled = Not b_Funk
         End With
     End Sub 'Mask_TZ_Zeilen()
 

@@ -201,9 +201,8 @@ Public Class Cls_30_Daten_Beleg
 
           If File.Exists(str_ViewW(int_i5)) Then
             File.Delete(str_ViewW(int_i5))
-          Else
-            File.Move(str_ViewP(int_i5), str_ViewW(int_i5))
           End If
+          File.Move(str_ViewP(int_i5), str_ViewW(int_i5))
 
         End If
 

@@ -39,6 +39,12 @@ Public Class Cls_30_Daten_Bestand
 
         Call Cls_02_DB_Bestand.DB_Einzel_Bestand()
 
+        ' A changed code must not be in use by another record yet, as in DatensatzBestand_New.
+        If int_Find_Dup > 0 And str_NN <> vgl_Kurz Then
+            MessageBox.Show("Kennzeichen bereits vorhanden")
+            Exit Sub
+        End If
+
         Dim i As Integer
 
         For i = 1 To int_AnzBest

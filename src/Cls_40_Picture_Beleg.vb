@@ -46,7 +46,8 @@ Public Class Cls_40_Picture_Beleg
                 Try
                     System.IO.File.Move(str_ViewP(int_AddMin), str_OldName)
                 Catch ex As Exception
-                    System.IO.File.Delete(str_ViewP(int_AddMin))
+                    ' The scan stays where it is, e.g. in Work when TZ_Scans has one of that name.
+                    MsgBox(ex.Message)
                 End Try
             End If
         Next

@@ -184,7 +184,7 @@ Class Cls_50_Detail
             End If
 
             If .tx_4_GDat_TT_bis.Text <> "" Then
-                If .tx_4_GDat_TT_von.Text > .tx_4_GDat_TT_bis.Text Then
+                If Val(.tx_4_GDat_TT_von.Text) > Val(.tx_4_GDat_TT_bis.Text) Then
                     .lbl_4_Plausi.Text = "GDat_TT-bis ist kleiner als GDat_TT-von"
                     .tx_4_GDat_TT_von.Focus()
                     Cls_00_Def.int_Merk_Plausi = 1
@@ -193,7 +193,7 @@ Class Cls_50_Detail
             End If
 
             If .tx_4_GDat_MM_bis.Text <> "" Then
-                If .tx_4_GDat_MM_von.Text > .tx_4_GDat_MM_bis.Text Then
+                If Val(.tx_4_GDat_MM_von.Text) > Val(.tx_4_GDat_MM_bis.Text) Then
                     .lbl_4_Plausi.Text = "GDat_MM-bis ist kleiner als GDat_MM-von"
                     .tx_4_GDat_MM_von.Focus()
                     Cls_00_Def.int_Merk_Plausi = 1
@@ -202,7 +202,7 @@ Class Cls_50_Detail
             End If
 
             If .tx_4_GDat_JJ_bis.Text <> "" Then
-                If .tx_4_GDat_JJ_von.Text > .tx_4_GDat_JJ_bis.Text Then
+                If Val(.tx_4_GDat_JJ_von.Text) > Val(.tx_4_GDat_JJ_bis.Text) Then
                     .lbl_4_Plausi.Text = "GDat_JJ-bis ist kleiner als GDat_JJ-von"
                     .tx_4_GDat_JJ_von.Focus()
                     Cls_00_Def.int_Merk_Plausi = 1
@@ -220,7 +220,7 @@ Class Cls_50_Detail
             End If
 
             If .tx_4_SDat_TT_bis.Text <> "" Then
-                If .tx_4_SDat_TT_von.Text > .tx_4_SDat_TT_bis.Text Then
+                If Val(.tx_4_SDat_TT_von.Text) > Val(.tx_4_SDat_TT_bis.Text) Then
                     .lbl_4_Plausi.Text = "SDat_TT-bis ist kleiner als SDat_TT-von"
                     .tx_4_SDat_TT_von.Focus()
                     Cls_00_Def.int_Merk_Plausi = 1
@@ -229,7 +229,7 @@ Class Cls_50_Detail
             End If
 
             If .tx_4_SDat_MM_bis.Text <> "" Then
-                If .tx_4_SDat_MM_von.Text > .tx_4_SDat_MM_bis.Text Then
+                If Val(.tx_4_SDat_MM_von.Text) > Val(.tx_4_SDat_MM_bis.Text) Then
                     .lbl_4_Plausi.Text = "SDat_MM-bis ist kleiner als SDat_MM-von"
                     .tx_4_SDat_MM_von.Focus()
                     Cls_00_Def.int_Merk_Plausi = 1
@@ -238,7 +238,7 @@ Class Cls_50_Detail
             End If
 
             If .tx_4_SDat_JJ_bis.Text <> "" Then
-                If .tx_4_SDat_JJ_von.Text > .tx_4_SDat_JJ_bis.Text Then
+                If Val(.tx_4_SDat_JJ_von.Text) > Val(.tx_4_SDat_JJ_bis.Text) Then
                     .lbl_4_Plausi.Text = "SDat_JJ-bis ist kleiner als SDat_JJ-von"
                     .tx_4_SDat_JJ_von.Focus()
                     Cls_00_Def.int_Merk_Plausi = 1
@@ -256,7 +256,7 @@ Class Cls_50_Detail
             End If
 
             If .tx_4_R1Dat_TT_bis.Text <> "" Then
-                If .tx_4_R1Dat_TT_von.Text > .tx_4_R1Dat_TT_bis.Text Then
+                If Val(.tx_4_R1Dat_TT_von.Text) > Val(.tx_4_R1Dat_TT_bis.Text) Then
                     .lbl_4_Plausi.Text = "R1Dat_TT-bis ist kleiner als R1Dat_TT-von"
                     .tx_4_R1Dat_TT_von.Focus()
                     Cls_00_Def.int_Merk_Plausi = 1
@@ -265,7 +265,7 @@ Class Cls_50_Detail
             End If
 
             If .tx_4_R1Dat_MM_bis.Text <> "" Then
-                If .tx_4_R1Dat_MM_von.Text > .tx_4_R1Dat_MM_bis.Text Then
+                If Val(.tx_4_R1Dat_MM_von.Text) > Val(.tx_4_R1Dat_MM_bis.Text) Then
                     .lbl_4_Plausi.Text = "R1Dat_MM-bis ist kleiner als R1Dat_MM-von"
                     .tx_4_R1Dat_MM_von.Focus()
                     Cls_00_Def.int_Merk_Plausi = 1
@@ -274,7 +274,7 @@ Class Cls_50_Detail
             End If
 
             If .tx_4_R1Dat_JJ_bis.Text <> "" Then
-                If .tx_4_R1Dat_JJ_von.Text > .tx_4_R1Dat_JJ_bis.Text Then
+                If Val(.tx_4_R1Dat_JJ_von.Text) > Val(.tx_4_R1Dat_JJ_bis.Text) Then
                     .lbl_4_Plausi.Text = "R1Dat_JJ-bis ist kleiner als R1Dat_JJ-von"
                     .tx_4_R1Dat_JJ_von.Focus()
                     Cls_00_Def.int_Merk_Plausi = 1
@@ -283,7 +283,7 @@ Class Cls_50_Detail
             End If
 
             If .tx_4_R2Dat_TT_bis.Text <> "" Then
-                If .tx_4_R2Dat_TT_von.Text > .tx_4_R2Dat_TT_bis.Text Then
+                If Val(.tx_4_R2Dat_TT_von.Text) > Val(.tx_4_R2Dat_TT_bis.Text) Then
                     .lbl_4_Plausi.Text = "R2Dat_TT-bis ist kleiner als R2Dat_TT-von"
                     .tx_4_R2Dat_TT_von.Focus()
                     Cls_00_Def.int_Merk_Plausi = 1
@@ -292,7 +292,7 @@ Class Cls_50_Detail
             End If
 
             If .tx_4_R2Dat_MM_bis.Text <> "" Then
-                If .tx_4_R2Dat_MM_von.Text > .tx_4_R2Dat_MM_bis.Text Then
+                If Val(.tx_4_R2Dat_MM_von.Text) > Val(.tx_4_R2Dat_MM_bis.Text) Then
                     .lbl_4_Plausi.Text = "R2Dat_MM-bis ist kleiner als R2Dat_MM-von"
                     .tx_4_R2Dat_MM_von.Focus()
                     Cls_00_Def.int_Merk_Plausi = 1
@@ -301,7 +301,7 @@ Class Cls_50_Detail
             End If
 
             If .tx_4_R2Dat_JJ_bis.Text <> "" Then
-                If .tx_4_R2Dat_JJ_von.Text > .tx_4_R2Dat_JJ_bis.Text Then
+                If Val(.tx_4_R2Dat_JJ_von.Text) > Val(.tx_4_R2Dat_JJ_bis.Text) Then
                     .lbl_4_Plausi.Text = "R2Dat_JJ-bis ist kleiner als R2Dat_JJ-von"
                     .tx_4_R2Dat_JJ_von.Focus()
                     Cls_00_Def.int_Merk_Plausi = 1

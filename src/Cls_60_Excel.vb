@@ -99,8 +99,8 @@ Public Class Cls_60_Excel
 
                 Do While dataReader.Read
 
-                    ' int_Samm_Pic is not cleared here. A row with a null t4_Sammel keeps the
-                    ' value from before.
+                    ' int_Samm_Pic is cleared for each row, so a null t4_Sammel counts as none.
+                    int_Samm_Pic = 0
                     str_Name = "" : str_Geb = "" : str_Vor = ""
                     str_EinSDatJ = "" : str_EinSDatM = "" : str_EinSDatT = ""
 
@@ -189,7 +189,8 @@ Public Class Cls_60_Excel
                     If int_SammNr_filt = 0 Then
                         For i = 0 To 32
                             If int_ex_Col(i) = 1 Then
-                                array(i) = dataReader(i).ToString
+                                ' A double quote inside a field is doubled, as CSV asks.
+                                array(i) = dataReader(i).ToString.Replace("""", """""")
                                 sw.Write(String.Format("""{0}"";", array(i)))
                             End If
                         Next

@@ -1,8 +1,8 @@
 Class Cls_80_Datum
 
     ''' <summary>
-    ''' A part that is not numeric is kept as 0 in the str_Old value. Datum_String reads the shared
-    ''' str_Tag, str_Mon and str_Jahr, so they are set before the call.
+    ''' A part that is not numeric is kept as 0 in the str_Old value and cleared in the shared
+    ''' str_Tag, str_Mon and str_Jahr, which Datum_String reads, so they are set before the call.
     ''' </summary>
     Public Shared Sub Ermitteln_GDay()
         '   Wochentag ermitteln
@@ -13,21 +13,21 @@ Class Cls_80_Datum
                 str_Tag = .tx_1_GDat_TT.Text
                 str_OldD1 = str_Tag
             Else
-                str_OldD1 = 0
+                str_Tag = "" : str_OldD1 = 0
             End If
             okay = IsNumeric(.tx_1_GDat_MM.Text)
             If okay = True Then
                 str_Mon = .tx_1_GDat_MM.Text
                 str_OldM1 = str_Mon
             Else
-                str_OldM1 = 0
+                str_Mon = "" : str_OldM1 = 0
             End If
             okay = IsNumeric(.tx_1_GDat_JJ.Text)
             If okay = True Then
                 str_Jahr = .tx_1_GDat_JJ.Text
                 str_OldY1 = str_Jahr
             Else
-                str_OldY1 = 0
+                str_Jahr = "" : str_OldY1 = 0
             End If
             int_FGdat = 1
             Datum_String()
@@ -43,21 +43,21 @@ Class Cls_80_Datum
                 str_Tag = .tx_1_SDat_TT.Text
                 str_OldD2 = str_Tag
             Else
-                str_OldD2 = 0
+                str_Tag = "" : str_OldD2 = 0
             End If
             okay = IsNumeric(.tx_1_SDat_MM.Text)
             If okay = True Then
                 str_Mon = .tx_1_SDat_MM.Text
                 str_OldM2 = str_Mon
             Else
-                str_OldM2 = 0
+                str_Mon = "" : str_OldM2 = 0
             End If
             okay = IsNumeric(.tx_1_SDat_JJ.Text)
             If okay = True Then
                 str_Jahr = .tx_1_SDat_JJ.Text
                 str_OldY2 = str_Jahr
             Else
-                str_OldY2 = 0
+                str_Jahr = "" : str_OldY2 = 0
             End If
             int_FSdat = 1
             Datum_String()

@@ -74,8 +74,9 @@ Class Cls_90_Print
         '
         '   Inhaltzeilen eintragen
         pr_OR = pr_OR + LH0
-        ' Only rows 1 to 18 are drawn. An XX row becomes a rule with LH1 of space on each side.
-        For i = 1 To 18
+        ' Rows 1 to 20 are drawn, the most that Print_Daten_TZ fills. An XX row becomes a rule with
+        ' LH1 of space on each side.
+        For i = 1 To 20
             If tx_Zeil1(i) = "XX" Then
                 pr_OR = pr_OR + LH1
                 gr.DrawLine(Pens.Black, pr_LR, pr_OR, pr_RR, pr_OR)
@@ -139,6 +140,7 @@ Class Cls_90_Print
         '   Fusszeilen eintragen
         gr.DrawString(tx_Fuss01, normalfont, Brushes.Black, pr_LR, pr_FP)
         gr.DrawString(str_SysDat & " " & TimeString, normalfont, Brushes.Black, pr_MP, pr_FP)
+        font.Dispose() : normalfont.Dispose() : fetfont.Dispose() : myPen.Dispose()
 
     End Sub
 
@@ -225,8 +227,9 @@ Class Cls_90_Print
             tx = .rtx_1_Sonstiges.Text
             k = Len(tx)
             ' Notes longer than 85 characters are cut at the last space within the first 85, at
-            ' most three times, and text after the third piece is not printed. If no space is
-            ' found, the row keeps its cleared value.
+            ' most three times, and text after the third piece is not printed. A rest of 85
+            ' characters or less is printed whole. If no space is found, the row keeps its
+            ' cleared value.
             If k > MaxLen Then
                 For j = MaxLen To 1 Step -1
                     If Mid(tx, j, 1) = " " Then
@@ -238,7 +241,7 @@ Class Cls_90_Print
                     End If
                 Next
                 For j = MaxLen To 1 Step -1
-                    If Mid(tx, j, 1) = " " Then
+                    If Mid(tx, j, 1) = " " Or j = Len(tx) Then
                         z = z + 1
                         tx_Zeil2(z) = Mid(tx, 1, j)
                         tx = Mid(tx, j + 1, k - j)
@@ -246,7 +249,7 @@ Class Cls_90_Print
                     End If
                 Next
                 For j = MaxLen To 1 Step -1
-                    If Mid(tx, j, 1) = " " Then
+                    If Mid(tx, j, 1) = " " Or j = Len(tx) Then
                         z = z + 1
                         tx_Zeil2(z) = Mid(tx, 1, j)
                         tx = Mid(tx, j + 1, k - j) & "..."

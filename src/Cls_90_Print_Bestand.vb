@@ -102,6 +102,7 @@ Friend Class Cls_90_Print_Bestand
 
         pr_Graphic.DrawString(tx_Fuss01, font8, Brushes.Black, pr_LR, pr_FP)
         pr_Graphic.DrawString(str_SysDat & " " & TimeString, font8, Brushes.Black, pr_MP, pr_FP)
+        font9.Dispose() : font8.Dispose() : font8b.Dispose() : MyPen.Dispose()
 
 
     End Sub
@@ -133,18 +134,19 @@ Friend Class Cls_90_Print_Bestand
     End Sub
 
     ''' <summary>
-    ''' Clears indexes 0 to 80 inclusive. Rows above 80 are not reset.
+    ''' Clears every row. The rows grow to hold all int_PR1 pages of 35 rows, at least 0 to 80.
     ''' </summary>
     Public Shared Sub Print_Zeilen_BS_Clear()
         Dim int_LL1 As Integer
 
+        If int_PR1 * 35 > UBound(tx_Zeil1) Then ReDim tx_Zeil1(int_PR1 * 35), tx_Zeil2(int_PR1 * 35), tx_Zeil3(int_PR1 * 35)
         int_LL1 = 0
         Do
             tx_Zeil1(int_LL1) = ""
             tx_Zeil2(int_LL1) = ""
             tx_Zeil3(int_LL1) = ""
             int_LL1 = int_LL1 + 1
-        Loop While int_LL1 <= 80
+        Loop While int_LL1 <= UBound(tx_Zeil1)
 
     End Sub
 

@@ -329,11 +329,11 @@ Partial Public Class FormTZ
     End Sub
 
     ''' <summary>
-    ''' Links the holding chosen in cbx_11_Best to the card shown, the way DatensatzBeleg_BestKZ
-    ''' links the default holding; with no card shown nothing happens.
+    ''' Links the holding chosen in cbx_11_Best to the card being changed, the way
+    ''' DatensatzBeleg_BestKZ links the default holding; a new card takes the default holding.
     ''' </summary>
     Private Sub cbx_11_Best_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cbx_11_Best.SelectionChangeCommitted
-        If int_MaxPos = 0 Then Exit Sub
+        If int_MaxPos = 0 Or int_VerarbTyp = 1 Then Exit Sub
         Dim str_Def As String = tx_Def_BKZ
         tx_Def_BKZ = cbx_11_Best.SelectedItem.ToString
         DatensatzBeleg_BestKZ()
@@ -358,6 +358,7 @@ Partial Public Class FormTZ
             Bestand_Zeigen(int_Max_ID.ToString)
         Else
             Cls_30_Daten_Bestand.DatensatzBestand_Update()
+            If bt_12_OK.Visible Then Exit Sub
             Bestand_Zeigen(str_ID)
         End If
     End Sub

@@ -61,6 +61,11 @@ Public Class Bestand_Test
                    f.bt_M_Bestand.PerformClick()
                    f.bt_BL_Next.PerformClick()
                    f.bt_0_Aend.PerformClick()
+                   f.tx_2_Kurz.Text = "A1"
+                   f.bt_12_OK.PerformClick()
+                   Assert.Contains("Kennzeichen bereits vorhanden", Meldungen)
+                   Assert.Equal("B1", Wert("select b4_BestKZ from b4_Basis where b4_ID = 1"))
+                   Assert.Equal("A1", Wert("select b4_BestKZ from b4_Basis where b4_ID = 3"))
                    f.tx_2_Kurz.Text = "B9"
                    f.bt_12_OK.PerformClick()
                    Assert.Equal("B9", Wert("select b4_BestKZ from b4_Basis where b4_ID = 1"))
@@ -120,12 +125,12 @@ Public Class Bestand_Test
     <Fact>
     Public Sub Bestandsliste_wird_auf_so_vielen_Seiten_gedruckt_wie_sie_braucht()
         Auf_UI(Sub()
-                   Dim f = Starten(String.Join(";", Enumerable.Range(1, 40).Select(Function(i) "INSERT INTO b4_Basis VALUES (" & i & ", 'K" & i & "', 'Bestand', 0)")))
+                   Dim f = Starten(String.Join(";", Enumerable.Range(1, 90).Select(Function(i) "INSERT INTO b4_Basis VALUES (" & i & ", 'K" & i & "', 'Bestand', 0)")))
                    f.bt_M_Bestand.PerformClick()
                    Dim vorschau As New PreviewPrintController
                    myDoc.PrintController = vorschau
                    f.bt_0_Print.PerformClick()
-                   Assert.Equal(2, vorschau.GetPreviewPageInfo().Length)
+                   Assert.Equal(3, vorschau.GetPreviewPageInfo().Length)
                End Sub)
     End Sub
 

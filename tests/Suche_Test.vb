@@ -80,6 +80,12 @@ Public Class Suche_Test
                    Assert.Equal(col_Label_Aktiv, f.gbx_Filter.BackColor)
                    f.bt_0_Filter.PerformClick()
                    Assert.Contains("1 von 3", f.lbl_Zaehler.Text)
+                   f.bt_0_Filter.PerformClick()
+                   f.tx_4_GOrt_von.Text = ""
+                   f.tx_4_SDat_TT_von.Text = "2"
+                   f.tx_4_SDat_TT_bis.Text = "10"
+                   f.bt_4_Starten.PerformClick()
+                   Assert.Contains("1 von 2", f.lbl_Zaehler.Text)
                End Sub)
     End Sub
 
@@ -105,7 +111,7 @@ Public Class Suche_Test
     <Fact>
     Public Sub Export_fragt_beim_Gesamtbestand_und_schreibt_eine_Zeile_je_Karte()
         Auf_UI(Sub()
-                   Dim f = Starten(Karten)
+                   Dim f = Starten(Karten & "; UPDATE t4_Beleg_TZ SET t4_Vorname = 'Carl ""Kalle""' WHERE t4_ID = 3")
                    f.bt_M_Beleg.PerformClick()
                    f.bt_0_Excel.PerformClick()
                    Assert.Contains("Soll wirklich der Gesamtbestand (3) exportiert werden?", Meldungen)
@@ -114,13 +120,14 @@ Public Class Suche_Test
                    Assert.Equal(4, str_Zeilen.Length)
                    Assert.StartsWith("""Name"";""Namenszusatz"";""Vorname"";", str_Zeilen(0))
                    Assert.Contains("""Becker"";", str_Zeilen(3))
+                   Assert.Contains("""Carl """"Kalle"""""";", str_Zeilen(3))
                End Sub)
     End Sub
 
     <Fact>
     Public Sub Karte_wird_mit_ihrem_Scan_gedruckt()
         Auf_UI(Sub()
-                   Dim f = Starten(Karten)
+                   Dim f = Starten(Karten & "; UPDATE t4_Beleg_TZ SET t4_Sonstiges = '" & New String("x"c, 80) & " und Ende' WHERE t4_ID = 3")
                    Scan("TZ_Scans", "Becker_Carl_19400202_a.jpg")
                    f.bt_M_Beleg.PerformClick()
                    Dim vorschau As New PreviewPrintController
@@ -128,6 +135,7 @@ Public Class Suche_Test
                    f.bt_0_Print.PerformClick()
                    Assert.Single(vorschau.GetPreviewPageInfo())
                    Assert.Equal("Becker", tx_Zeil2(1))
+                   Assert.Contains("Ende", tx_Zeil2)
                End Sub)
     End Sub
 

@@ -15,7 +15,9 @@ Public Class Verwaltung_Test
                    f.chk_9_Var3.Checked = True
                    f.tx_9_Var3.Text = "Pate"
                    f.tx_9_Size3.Text = "80"
+                   f.tx_9_Size4.Text = ""
                    f.bt_Ad_OK.PerformClick()
+                   Assert.Equal(0L, Wert("select a1_Size from a1_Mask where a1_ID = 4"))
                    Assert.Equal(1L, Wert("select a1_Merk from a1_Mask where a1_ID = 1"))
                    Assert.Equal("Taufe", Wert("select a1_Text from a1_Mask where a1_ID = 1"))
                    Assert.Equal(50L, Wert("select a1_Size from a1_Mask where a1_ID = 3"))

@@ -49,6 +49,10 @@ Public Class Workspace_Test
                    Einlesen(f, "Krause_Emil_19300415.jpg")
                    Assert.Contains("Keine Auswahl erfolgt !", Meldungen)
                    Assert.Contains(Meldungen, Function(m) m.StartsWith("Auswahldatei - ungültige Endung!"))
+                   Scan("Work", "Krause_Emil_19300415_a.jpg")
+                   Scan("Work", "Lang_Otto_19310101_b.jpg")
+                   Einlesen(f, "Krause_Emil_19300415_a.jpg", "Lang_Otto_19310101_b.jpg")
+                   Assert.Contains(Meldungen, Function(m) m.StartsWith("Auswahldateien passen nicht zusammen!"))
                End Sub)
     End Sub
 
@@ -133,10 +137,24 @@ Public Class Workspace_Test
     End Sub
 
     <Fact>
+    Public Sub Scan_einer_Sammlung_bleibt_in_Work_wenn_sein_Name_belegt_ist()
+        Auf_UI(Sub()
+                   Dim f = Starten()
+                   Scan("TZ_Scans", "000301_a.jpg")
+                   Scan("Work", "123456_a.jpg")
+                   Einlesen(f, "123456_a.jpg")
+                   Meldungen.Clear()
+                   f.Bt_12_Ready.PerformClick()
+                   Assert.True(File.Exists(Datei("Work", "123456_a.jpg")))
+                   Assert.Single(Meldungen)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Pruefung_DB_Scan_listet_die_Karten_ohne_Scan()
         Auf_UI(Sub()
                    Dim f = Starten("INSERT INTO t4_Beleg_TZ (t4_ID, t4_Mandant, t4_Name, t4_Vorname, t4_Geschlecht, t4_SDat_TT, t4_SDat_MM, t4_SDat_JJ, t4_Sammel) VALUES " &
-                                   "(1, 1, 'Meier', 'Anna', 'W', 10, 3, 1950, 0), (2, 1, 'Kunz', 'Karl', 'M', 1, 2, 1950, 301), (3, 1, 'Ohne', 'Scan', 'M', 1, 1, 1900, 0)")
+                                   "(1, 1, 'Meier', 'Anna', 'W', 10, 3, 1950, 0), (2, 1, 'Kunz', 'Karl', 'M', 1, 2, 1950, 301), (3, 1, 'Ohne', 'Scan', 'M', 1, 1, 1900, NULL)")
                    Scan("TZ_Scans", "Meier_Anna_19500310_a.jpg")
                    Scan("TZ_Scans", "000301_a.jpg")
                    f.bt_M_DB.PerformClick()
