@@ -1064,8 +1064,8 @@ Partial Class FormTZ
         Me.lbl_TZD_4_GebDat.Name = "lbl_TZD_4_GebDat"
         Me.lbl_TZD_4_GebDat.Size = New System.Drawing.Size(47, 13)
         Me.lbl_TZD_4_GebDat.TabIndex = 16
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
+        InitializeComponent_Beleg_bis_Detail()
+        InitializeComponent_Detail_bis_Info()
+        InitializeComponent_Info_bis_Hauptfenster()
     End Sub
 End Class

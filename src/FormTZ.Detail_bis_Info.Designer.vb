@@ -5,7 +5,7 @@ Partial Class FormTZ
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeComponent_Detail_bis_Info()
         '
         'lbl_4_GDatMM
         '

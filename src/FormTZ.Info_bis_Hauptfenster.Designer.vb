@@ -5,7 +5,7 @@ Partial Class FormTZ
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeComponent_Info_bis_Hauptfenster()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FormTZ))
         Me.bt_I_OK.Location = New System.Drawing.Point(591, 306)
         Me.bt_I_OK.Name = "bt_I_OK"
