@@ -30,7 +30,7 @@ Class Cls_02_DB_Beleg
         If str_GDM <> "" Then str_Where1 += " and t4_GDat_MM = " + CLng(Val(str_GDM)).ToString
         If str_GDJ <> "" Then str_Where1 += " and t4_GDat_JJ = " + CLng(Val(str_GDJ)).ToString
         ' The count also includes the record itself when it is already stored.
-        int_Find_Dup = GetNumberOfRecordsTyp(Con, tx_Tab(1, 1), CStr(str_Where1))
+        int_Find_Dup = GetNumberOfRecordsTyp(Con, tx_Tab(1, 1), str_Where1)
         If int_Find_Dup = 0 Then Exit Sub
         ' With int_MenNr 6 only the count in int_Find_Dup is kept, and no labels are filled.
         If int_MenNr = 6 Then Exit Sub
@@ -136,13 +136,13 @@ Class Cls_02_DB_Beleg
     Public Shared Sub DB_Beleg_Update()
         str_Modul = "DB_Beleg_Update"
         ' The set clause is joined directly to "where", so str_UString must end with a space.
-        mySelect.CommandText = "update " & tx_Tab(1, 1) & " set " & str_UString + "where t4_ID = " + str_ID.ToString
+        mySelect.CommandText = "update " & tx_Tab(1, 1) & " set " & str_UString + "where t4_ID = " + str_ID
         DB_Execute()
     End Sub
 
     Public Shared Sub DB_Beleg_Delete()
         str_Modul = "DB_Beleg_Delete"
-        mySelect.CommandText = "delete * from " & tx_Tab(1, 1) & " where t4_ID = " & str_ID.ToString
+        mySelect.CommandText = "delete * from " & tx_Tab(1, 1) & " where t4_ID = " & str_ID
         DB_Execute()
     End Sub
 
@@ -167,7 +167,7 @@ Class Cls_02_DB_Beleg
         mySelect.CommandText = "select * from " & tx_Tab(i_Tab, i_Tab2)
         If int_Merk_Where = 1 Then  'oder neu selektiert
             mySelect.CommandText += str_Where1
-            NumRecords = GetNumberOfRecordsTyp(Con, tx_Tab(i_Tab, i_Tab2), CStr(str_Where1))
+            NumRecords = GetNumberOfRecordsTyp(Con, tx_Tab(i_Tab, i_Tab2), str_Where1)
             FormTZ.Stat_AnzSel.Text = "Selektiert: " + NumRecords.ToString
         Else
 
@@ -217,7 +217,7 @@ Class Cls_02_DB_Beleg
 
         If int_Merk_Sel <> 0 Then
             mySelect.CommandText = "select count(*) from " & tx_Tab(int_TabInd, i_Tab2) & str_Where + str_Search2
-            NumRecords = GetNumberOfRecordsTyp(Con, tx_Tab(int_TabInd, i_Tab2), CStr(str_Where + str_Search2))
+            NumRecords = GetNumberOfRecordsTyp(Con, tx_Tab(int_TabInd, i_Tab2), str_Where + str_Search2)
             FormTZ.Stat_AnzSel.Text = "Selektiert: " + NumRecords.ToString
             ' On no hits all selection flags are reset, so a later DB_Tab_All reads the unfiltered
             ' table. The grid is not reloaded here.
@@ -401,7 +401,7 @@ Class Cls_02_DB_Beleg
         FormTZ.dgv.ClearSelection()
         If int_Merk_Sel <> 0 Then
             mySelect.CommandText = "select count(*) from " & tx_Tab(int_TabInd, 5) & str_Where1
-            NumRecords = GetNumberOfRecordsTyp(Con, tx_Tab(int_TabInd, 5), CStr(str_Where1))
+            NumRecords = GetNumberOfRecordsTyp(Con, tx_Tab(int_TabInd, 5), str_Where1)
             FormTZ.Stat_AnzSel.Text = "Selektiert: " + NumRecords.ToString
             If NumRecords = 0 Then
                 MsgBox("Keine Treffer!")
@@ -453,7 +453,7 @@ Class Cls_02_DB_Beleg
         FormTZ.dgv.ClearSelection()
         ' str_Where1 plus str_Search2 must form a complete where clause starting with " where".
         mySelect.CommandText = "select count(*) from " & tx_Tab(int_TabInd, 1) & str_Where1 & str_Search2
-        NumRecords = GetNumberOfRecordsTyp(Con, tx_Tab(int_TabInd, 1), CStr(str_Where1 + str_Search2))
+        NumRecords = GetNumberOfRecordsTyp(Con, tx_Tab(int_TabInd, 1), str_Where1 + str_Search2)
         FormTZ.Stat_AnzSel.Text = "Selektiert: " + NumRecords.ToString
         If NumRecords = 0 Then
             MsgBox("Keine Treffer!")
@@ -473,7 +473,7 @@ Class Cls_02_DB_Beleg
         Dim dataReader As OleDb.OleDbDataReader = mySelect.ExecuteReader
         Dim rec As Integer = 0
         Dim r_ID As Integer
-        NumRecords = GetNumberOfRecordsTyp(Con, tx_Tab(int_TabInd, 1), CStr(str_Where1 + str_Search2))
+        NumRecords = GetNumberOfRecordsTyp(Con, tx_Tab(int_TabInd, 1), str_Where1 + str_Search2)
         FormTZ.Stat_AnzSel.Text = "Selektiert: " + NumRecords.ToString
 
         Do While dataReader.Read()
@@ -507,7 +507,7 @@ Class Cls_02_DB_Beleg
         myDataSet.Clear()
         FormTZ.dgv.ClearSelection()
         mySelect.CommandText = "select count(*) from " & tx_Tab(int_TabInd, 1) & str_Where1
-        NumRecords = GetNumberOfRecordsTyp(Con, tx_Tab(int_TabInd, 1), CStr(str_Where1 + str_Search2))
+        NumRecords = GetNumberOfRecordsTyp(Con, tx_Tab(int_TabInd, 1), str_Where1 + str_Search2)
         FormTZ.Stat_AnzSel.Text = "Selektiert: " + NumRecords.ToString
         If NumRecords = 0 Then
             MsgBox("Keine Treffer!")

@@ -29,7 +29,7 @@ Friend Class Cls_02_DB_Relation
         str_Modul = "DB_Relation_Delete"
 
         ' Removes every relation between record str_ID and Aus4.
-        str_DB = " where r4_FK_t4 = " & (str_ID).ToString & " and r4_FK_b4 = " & (Aus4).ToString
+        str_DB = " where r4_FK_t4 = " & str_ID & " and r4_FK_b4 = " & Aus4.ToString
 
         mySelect.CommandText = "Delete * from " & tx_Tab(1, 5) & str_DB
         DB_Execute()
@@ -38,7 +38,7 @@ Friend Class Cls_02_DB_Relation
     Public Shared Sub DB_Relation_Delete_Search()
         str_Modul = "DB_Relation_Delete_Search"
 
-        str_DB = " where r4_ID = " & (str_ID).ToString
+        str_DB = " where r4_ID = " & str_ID
 
         mySelect.CommandText = "Delete * from " & tx_Tab(1, 5) & str_DB
         DB_Execute()

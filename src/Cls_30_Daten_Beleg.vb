@@ -248,7 +248,7 @@ Public Class Cls_30_Daten_Beleg
   Public Shared Sub DatensatzBeleg_Delete()
 
     ' Search rows for this record go first, then its relations, then the record itself.
-    mySelect.CommandText = "delete * from " + tx_Tab(1, 2) + " where s1_F_ID = " + str_ID.ToString  'analog Query _T2
+    mySelect.CommandText = "delete * from " + tx_Tab(1, 2) + " where s1_F_ID = " + str_ID  'analog Query _T2
     Cls_02_DB.DB_Execute()
 
 

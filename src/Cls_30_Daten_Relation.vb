@@ -10,7 +10,7 @@ Public Class Cls_30_Daten_Relation
         str_DBR42 = str_DBR42 + "values ('"
         str_DBR42 = str_DBR42 + int_MaxBS_ID.ToString + "', '"
 
-        str_DBR42 = str_DBR42 + str_ID.ToString + "', '"
+        str_DBR42 = str_DBR42 + str_ID + "', '"
         str_DBR42 = str_DBR42 + Aus4.ToString + "')"
 
     End Sub

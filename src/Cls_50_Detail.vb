@@ -439,9 +439,9 @@ Class Cls_50_Detail
                     Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + " and "
                 End If
                 If .tx_4_GDat_TT_bis.Text <> "" Then
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_GDat_TT >= " + Filter_Sql_Zahl(.tx_4_GDat_TT_von.Text) + " and " + "t4_GDat_TT <= " + Filter_Sql_Zahl(.tx_4_GDat_TT_bis.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_GDat_TT >= " + Filter_Sql_Zahl(.tx_4_GDat_TT_von.Text) + " and " + "t4_GDat_TT <= " + Filter_Sql_Zahl(.tx_4_GDat_TT_bis.Text)
                 Else
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_GDat_TT = " + Filter_Sql_Zahl(.tx_4_GDat_TT_von.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_GDat_TT = " + Filter_Sql_Zahl(.tx_4_GDat_TT_von.Text)
                 End If
                 ptr_Filter_num += 1
             End If
@@ -451,9 +451,9 @@ Class Cls_50_Detail
                     Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + " and "
                 End If
                 If .tx_4_GDat_MM_bis.Text <> "" Then
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_GDat_MM >= " + Filter_Sql_Zahl(.tx_4_GDat_MM_von.Text) + " and " + "t4_GDat_MM <= " + Filter_Sql_Zahl(.tx_4_GDat_MM_bis.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_GDat_MM >= " + Filter_Sql_Zahl(.tx_4_GDat_MM_von.Text) + " and " + "t4_GDat_MM <= " + Filter_Sql_Zahl(.tx_4_GDat_MM_bis.Text)
                 Else
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_GDat_MM = " + Filter_Sql_Zahl(.tx_4_GDat_MM_von.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_GDat_MM = " + Filter_Sql_Zahl(.tx_4_GDat_MM_von.Text)
                 End If
                 ptr_Filter_num += 1
             End If
@@ -463,9 +463,9 @@ Class Cls_50_Detail
                     Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + " and "
                 End If
                 If .tx_4_GDat_JJ_bis.Text <> "" Then
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_GDat_JJ >= " + Filter_Sql_Zahl(.tx_4_GDat_JJ_von.Text) + " and " + "t4_GDat_JJ <= " + Filter_Sql_Zahl(.tx_4_GDat_JJ_bis.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_GDat_JJ >= " + Filter_Sql_Zahl(.tx_4_GDat_JJ_von.Text) + " and " + "t4_GDat_JJ <= " + Filter_Sql_Zahl(.tx_4_GDat_JJ_bis.Text)
                 Else
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_GDat_JJ = " + Filter_Sql_Zahl(.tx_4_GDat_JJ_von.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_GDat_JJ = " + Filter_Sql_Zahl(.tx_4_GDat_JJ_von.Text)
                 End If
                 ptr_Filter_num += 1
             End If
@@ -496,9 +496,9 @@ Class Cls_50_Detail
                     Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + " and "
                 End If
                 If .tx_4_SDat_TT_bis.Text <> "" Then
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_SDat_TT >= " + Filter_Sql_Zahl(.tx_4_SDat_TT_von.Text) + " and " + "t4_SDat_TT <= " + Filter_Sql_Zahl(.tx_4_SDat_TT_bis.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_SDat_TT >= " + Filter_Sql_Zahl(.tx_4_SDat_TT_von.Text) + " and " + "t4_SDat_TT <= " + Filter_Sql_Zahl(.tx_4_SDat_TT_bis.Text)
                 Else
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_SDat_TT = " + Filter_Sql_Zahl(.tx_4_SDat_TT_von.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_SDat_TT = " + Filter_Sql_Zahl(.tx_4_SDat_TT_von.Text)
                 End If
                 ptr_Filter_num += 1
             End If
@@ -508,9 +508,9 @@ Class Cls_50_Detail
                     Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + " and "
                 End If
                 If .tx_4_SDat_MM_bis.Text <> "" Then
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_SDat_MM >= " + Filter_Sql_Zahl(.tx_4_SDat_MM_von.Text) + " and " + "t4_SDat_MM <= " + Filter_Sql_Zahl(.tx_4_SDat_MM_bis.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_SDat_MM >= " + Filter_Sql_Zahl(.tx_4_SDat_MM_von.Text) + " and " + "t4_SDat_MM <= " + Filter_Sql_Zahl(.tx_4_SDat_MM_bis.Text)
                 Else
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_SDat_MM = " + Filter_Sql_Zahl(.tx_4_SDat_MM_von.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_SDat_MM = " + Filter_Sql_Zahl(.tx_4_SDat_MM_von.Text)
                 End If
                 ptr_Filter_num += 1
             End If
@@ -520,9 +520,9 @@ Class Cls_50_Detail
                     Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + " and "
                 End If
                 If .tx_4_SDat_JJ_bis.Text <> "" Then
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_SDat_JJ >= " + Filter_Sql_Zahl(.tx_4_SDat_JJ_von.Text) + " and " + "t4_SDat_JJ <= " + Filter_Sql_Zahl(.tx_4_SDat_JJ_bis.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_SDat_JJ >= " + Filter_Sql_Zahl(.tx_4_SDat_JJ_von.Text) + " and " + "t4_SDat_JJ <= " + Filter_Sql_Zahl(.tx_4_SDat_JJ_bis.Text)
                 Else
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_SDat_JJ = " + Filter_Sql_Zahl(.tx_4_SDat_JJ_von.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_SDat_JJ = " + Filter_Sql_Zahl(.tx_4_SDat_JJ_von.Text)
                 End If
                 ptr_Filter_num += 1
             End If
@@ -547,9 +547,9 @@ Class Cls_50_Detail
                     Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + " and "
                 End If
                 If .tx_4_R1Dat_TT_bis.Text <> "" Then
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R1Dat_TT >= " + Filter_Sql_Zahl(.tx_4_R1Dat_TT_von.Text) + " and " + "t4_R1Dat_TT <= " + Filter_Sql_Zahl(.tx_4_R1Dat_TT_bis.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R1Dat_TT >= " + Filter_Sql_Zahl(.tx_4_R1Dat_TT_von.Text) + " and " + "t4_R1Dat_TT <= " + Filter_Sql_Zahl(.tx_4_R1Dat_TT_bis.Text)
                 Else
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R1Dat_TT = " + Filter_Sql_Zahl(.tx_4_R1Dat_TT_von.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R1Dat_TT = " + Filter_Sql_Zahl(.tx_4_R1Dat_TT_von.Text)
                 End If
                 ptr_Filter_num += 1
             End If
@@ -559,9 +559,9 @@ Class Cls_50_Detail
                     Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + " and "
                 End If
                 If .tx_4_R1Dat_MM_bis.Text <> "" Then
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R1Dat_MM >= " + Filter_Sql_Zahl(.tx_4_R1Dat_MM_von.Text) + " and " + "t4_R1Dat_MM <= " + Filter_Sql_Zahl(.tx_4_R1Dat_MM_bis.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R1Dat_MM >= " + Filter_Sql_Zahl(.tx_4_R1Dat_MM_von.Text) + " and " + "t4_R1Dat_MM <= " + Filter_Sql_Zahl(.tx_4_R1Dat_MM_bis.Text)
                 Else
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R1Dat_MM = " + Filter_Sql_Zahl(.tx_4_R1Dat_MM_von.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R1Dat_MM = " + Filter_Sql_Zahl(.tx_4_R1Dat_MM_von.Text)
                 End If
                 ptr_Filter_num += 1
             End If
@@ -571,9 +571,9 @@ Class Cls_50_Detail
                     Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + " and "
                 End If
                 If .tx_4_R1Dat_JJ_bis.Text <> "" Then
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R1Dat_JJ >= " + Filter_Sql_Zahl(.tx_4_R1Dat_JJ_von.Text) + " and " + "t4_R1Dat_JJ <= " + Filter_Sql_Zahl(.tx_4_R1Dat_JJ_bis.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R1Dat_JJ >= " + Filter_Sql_Zahl(.tx_4_R1Dat_JJ_von.Text) + " and " + "t4_R1Dat_JJ <= " + Filter_Sql_Zahl(.tx_4_R1Dat_JJ_bis.Text)
                 Else
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R1Dat_JJ = " + Filter_Sql_Zahl(.tx_4_R1Dat_JJ_von.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R1Dat_JJ = " + Filter_Sql_Zahl(.tx_4_R1Dat_JJ_von.Text)
                 End If
                 ptr_Filter_num += 1
             End If
@@ -583,9 +583,9 @@ Class Cls_50_Detail
                     Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + " and "
                 End If
                 If .tx_4_R2Dat_TT_bis.Text <> "" Then
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R2Dat_TT >= " + Filter_Sql_Zahl(.tx_4_R2Dat_TT_von.Text) + " and " + "t4_R2Dat_TT <= " + Filter_Sql_Zahl(.tx_4_R2Dat_TT_bis.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R2Dat_TT >= " + Filter_Sql_Zahl(.tx_4_R2Dat_TT_von.Text) + " and " + "t4_R2Dat_TT <= " + Filter_Sql_Zahl(.tx_4_R2Dat_TT_bis.Text)
                 Else
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R2Dat_TT = " + Filter_Sql_Zahl(.tx_4_R2Dat_TT_von.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R2Dat_TT = " + Filter_Sql_Zahl(.tx_4_R2Dat_TT_von.Text)
                 End If
                 ptr_Filter_num += 1
             End If
@@ -595,9 +595,9 @@ Class Cls_50_Detail
                     Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + " and "
                 End If
                 If .tx_4_R2Dat_MM_bis.Text <> "" Then
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R2Dat_MM >= " + Filter_Sql_Zahl(.tx_4_R2Dat_MM_von.Text) + " and " + "t4_R2Dat_MM <= " + Filter_Sql_Zahl(.tx_4_R2Dat_MM_bis.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R2Dat_MM >= " + Filter_Sql_Zahl(.tx_4_R2Dat_MM_von.Text) + " and " + "t4_R2Dat_MM <= " + Filter_Sql_Zahl(.tx_4_R2Dat_MM_bis.Text)
                 Else
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R2Dat_MM = " + Filter_Sql_Zahl(.tx_4_R2Dat_MM_von.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R2Dat_MM = " + Filter_Sql_Zahl(.tx_4_R2Dat_MM_von.Text)
                 End If
                 ptr_Filter_num += 1
             End If
@@ -607,9 +607,9 @@ Class Cls_50_Detail
                     Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + " and "
                 End If
                 If .tx_4_R2Dat_JJ_bis.Text <> "" Then
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R2Dat_JJ >= " + Filter_Sql_Zahl(.tx_4_R2Dat_JJ_von.Text) + " and " + "t4_R2Dat_JJ <= " + Filter_Sql_Zahl(.tx_4_R2Dat_JJ_bis.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R2Dat_JJ >= " + Filter_Sql_Zahl(.tx_4_R2Dat_JJ_von.Text) + " and " + "t4_R2Dat_JJ <= " + Filter_Sql_Zahl(.tx_4_R2Dat_JJ_bis.Text)
                 Else
-                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R2Dat_JJ = " + Filter_Sql_Zahl(.tx_4_R2Dat_JJ_von.Text) & ""
+                    Cls_00_Def.str_Filter = Cls_00_Def.str_Filter + "t4_R2Dat_JJ = " + Filter_Sql_Zahl(.tx_4_R2Dat_JJ_von.Text)
                 End If
                 ptr_Filter_num += 1
             End If
@@ -641,7 +641,7 @@ Class Cls_50_Detail
         Cls_00_Def.int_Merk_Where = 0
         Cls_00_Def.str_Where1 = ""
 
-        Cls_00_Def.str_Filter = Cls_00_Def.str_Filter & "r4_FK_b4 = " & Cls_00_Def.Aus4.ToString() & ""
+        Cls_00_Def.str_Filter = Cls_00_Def.str_Filter & "r4_FK_b4 = " & Cls_00_Def.Aus4.ToString()
 
         Cls_00_Def.str_Where1 = Cls_00_Def.str_Filter
         Cls_00_Def.int_Merk_Where = 1
