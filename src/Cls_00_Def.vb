@@ -444,7 +444,7 @@ Friend Class Cls_00_Def
     Public Shared Aus1 As Integer
     Public Shared Aus2 As String
     Public Shared Aus3 As Integer
-    Public Shared Aus4 As Integer
+    Public Shared int_BKZ_ID As Integer
     Public Shared tx_Def_BKZ As String
     Public Shared int_Def_BKZ As Integer
     Public Shared str_BKZ7 As String

@@ -100,13 +100,13 @@ Friend Class Cls_02_DB_Bestand
 
     Public Shared Sub DB_Bestand_Update_Text()
         str_Modul = "DB_Bestand_Update_Text"
-        DB_Param("update " & tx_Tab(2, 1) & " set " & str_UString & "where b4_ID = @p0", Aus4)
+        DB_Param("update " & tx_Tab(2, 1) & " set " & str_UString & "where b4_ID = @p0", int_BKZ_ID)
         DB_Execute()
     End Sub
 
     Public Shared Sub DB_Bestand_Delete()
         str_Modul = "DB_Bestand_Delete"
-        DB_Param("delete from " & tx_Tab(2, 1) & " where b4_ID = @p0", Aus4)
+        DB_Param("delete from " & tx_Tab(2, 1) & " where b4_ID = @p0", int_BKZ_ID)
         DB_Execute()
     End Sub
 

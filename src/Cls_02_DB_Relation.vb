@@ -28,8 +28,8 @@ Friend Class Cls_02_DB_Relation
     Public Shared Sub DB_Relation_Delete()
         str_Modul = "DB_Relation_Delete"
 
-        ' Removes every relation between record str_ID and Aus4.
-        str_DB = " where r4_FK_t4 = " & str_ID & " and r4_FK_b4 = " & Aus4.ToString
+        ' Removes every relation between record str_ID and int_BKZ_ID.
+        str_DB = " where r4_FK_t4 = " & str_ID & " and r4_FK_b4 = " & int_BKZ_ID.ToString
 
         mySelect.CommandText = "Delete * from " & tx_Tab(1, 5) & str_DB
         DB_Execute()

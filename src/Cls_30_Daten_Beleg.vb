@@ -91,7 +91,7 @@ Public Class Cls_30_Daten_Beleg
       End If
       For i = 0 To int_AnzBest
         If tx_BKZ1(i) = tx_Def_BKZ Then
-          Aus4 = int_BKZ1(i)
+          int_BKZ_ID = int_BKZ1(i)
           ' Setting i to the upper bound ends the loop after this pass, so the first match wins.
           i = int_AnzBest
         End If
@@ -103,7 +103,7 @@ Public Class Cls_30_Daten_Beleg
       Cls_02_DB_Relation.DB_Relation_Insert()
       ' Mode 1 is passed when a relation is added; DatensatzBeleg_Delete passes 2 for each removed
       ' one.
-      Cls_02_DB_Bestand.DB_Bestand_Update(1, Aus4)
+      Cls_02_DB_Bestand.DB_Bestand_Update(1, int_BKZ_ID)
     End If
 
   End Sub
@@ -255,9 +255,9 @@ Public Class Cls_30_Daten_Beleg
     ' Positions run from 0 to int_AnzBestPos inclusive; each code goes to DB_Bestand_Update with
     ' mode 2, the counterpart of mode 1 on insert.
     For int_i5 = 0 To int_AnzBestPos
-      Aus4 = int_BKZ2(int_i5)
+      int_BKZ_ID = int_BKZ2(int_i5)
       Cls_02_DB_Relation.DB_Relation_Delete()
-      Cls_02_DB_Bestand.DB_Bestand_Update(2, Aus4)
+      Cls_02_DB_Bestand.DB_Bestand_Update(2, int_BKZ_ID)
     Next
     Cls_02_DB_Beleg.DB_Beleg_Delete()
 

@@ -49,9 +49,9 @@ Public Class Cls_30_Daten_Bestand
 
         For i = 1 To int_AnzBest
             ' Only the first match counts, because setting i to the upper bound ends the loop.
-            ' With no match, Aus4 keeps its earlier value. The code is looked up as it was loaded.
+            ' With no match, int_BKZ_ID keeps its earlier value. The code is looked up as it was loaded.
             If vgl_Kurz = tx_BKZ1(i) Then
-                Aus4 = int_BKZ1(i)
+                int_BKZ_ID = int_BKZ1(i)
                 i = int_AnzBest
             End If
         Next
@@ -90,7 +90,7 @@ Public Class Cls_30_Daten_Bestand
         str_NN = FormTZ.tx_2_Kurz.Text
         For i = 1 To int_AnzBest
             If str_NN = tx_BKZ1(i) Then
-                Aus4 = int_BKZ1(i)
+                int_BKZ_ID = int_BKZ1(i)
                 i = int_AnzBest
             End If
         Next

@@ -2,7 +2,7 @@ Imports QUABERA.Cls_00_Def
 Public Class Cls_30_Daten_Relation
 
     ''' <summary>
-    ''' The values are int_MaxBS_ID, str_ID and Aus4, in that order, each quoted as a string.
+    ''' The values are int_MaxBS_ID, str_ID and int_BKZ_ID, in that order, each quoted as a string.
     ''' </summary>
     Public Shared Sub DB_StrukturRS_Fuellen()
 
@@ -11,7 +11,7 @@ Public Class Cls_30_Daten_Relation
         str_DBR42 = str_DBR42 + int_MaxBS_ID.ToString + "', '"
 
         str_DBR42 = str_DBR42 + str_ID + "', '"
-        str_DBR42 = str_DBR42 + Aus4.ToString + "')"
+        str_DBR42 = str_DBR42 + int_BKZ_ID.ToString + "')"
 
     End Sub
 

@@ -633,7 +633,7 @@ Class Cls_50_Detail
         Cls_00_Def.int_Merk_Where = 1
     End Sub
     ''' <summary>
-    ''' Replaces any field filter with one condition on r4_FK_b4 equal to Aus4. The value goes in
+    ''' Replaces any field filter with one condition on r4_FK_b4 equal to int_BKZ_ID. The value goes in
     ''' unquoted as its ToString text. str_Search2 and str_Order are left as they are.
     ''' </summary>
     Public Shared Sub Filter_BKZ_Where()
@@ -641,7 +641,7 @@ Class Cls_50_Detail
         Cls_00_Def.int_Merk_Where = 0
         Cls_00_Def.str_Where1 = ""
 
-        Cls_00_Def.str_Filter = Cls_00_Def.str_Filter & "r4_FK_b4 = " & Cls_00_Def.Aus4.ToString()
+        Cls_00_Def.str_Filter = Cls_00_Def.str_Filter & "r4_FK_b4 = " & Cls_00_Def.int_BKZ_ID.ToString()
 
         Cls_00_Def.str_Where1 = Cls_00_Def.str_Filter
         Cls_00_Def.int_Merk_Where = 1

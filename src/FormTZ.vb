@@ -470,7 +470,7 @@ Partial Public Class FormTZ
             Start_Beleg()
             Exit Sub
         End If
-        Aus4 = int_BKZ1(cbx_0_BKZ.SelectedIndex + 1)
+        int_BKZ_ID = int_BKZ1(cbx_0_BKZ.SelectedIndex + 1)
         Cls_50_Detail.Filter_BKZ_Where()
         str_Search1 = tx_BKZ1(cbx_0_BKZ.SelectedIndex + 1)
         int_Merk_Sel = 1
