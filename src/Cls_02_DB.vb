@@ -155,11 +155,10 @@ Class Cls_02_DB
 
     Public Shared Sub DB_A0_UpdateMerker(int_MI As Integer)
 
-        Dim int_X As Integer = 1
         ' Set so that a failed update is logged under this module name by DB_Execute.
         str_Modul = "DB_InfoMerker"
 
-        mySelect.CommandText = "update a0_System set a0_MerkInfo = '" & int_MI.ToString & "' where a0_ID = " & int_X.ToString
+        mySelect.CommandText = "update a0_System set a0_MerkInfo = '" & int_MI.ToString & "' where a0_ID = 1"
         DB_Execute()
 
     End Sub
@@ -264,8 +263,7 @@ Class Cls_02_DB
     Public Shared Sub DB_Error_High()
 
         mySelect.Connection = con
-        Dim str_Bef As String = "Select MAX(y4_ID) from y4_Log_TZ"
-        mySelect.CommandText = str_Bef
+        mySelect.CommandText = "Select MAX(y4_ID) from y4_Log_TZ"
         myAdapter.SelectCommand = mySelect
         Try
 
@@ -438,9 +436,7 @@ Class Cls_02_DB
 
         ' The level is written even if a step failed, because DB_Execute only logs errors and
         ' returns.
-        Dim str_U As String = "a0_MerkUpdate = '" & int_MaxUpd.ToString & "'"
-
-        mySelect.CommandText = "update a0_System set " & str_U & "where a0_ID = 1"
+        mySelect.CommandText = "update a0_System set a0_MerkUpdate = '" & int_MaxUpd.ToString & "' where a0_ID = 1"
         DB_Execute()
 
     End Sub
@@ -655,12 +651,11 @@ Class Cls_02_DB
 
         'Tabelle t4 normalisieren - hier filetrn ist nicht der Test auf bestimmte Werte entscheidend, sondern das Update generell
         RecGes = 0
-        Dim int_N As Integer = 0
 
         ' Needs dbl_Tab_ID and dbl_Anz_t4 from DB_ID_Load; sets t4_Sammel to 0 for every loaded ID
         ' so the new column holds no NULLs.
         For iX As Integer = 0 To dbl_Anz_t4
-            str_UString = "t4_Sammel = '" & int_N.ToString & "'"   'Test oder echte Arbeit
+            str_UString = "t4_Sammel = '0'"   'Test oder echte Arbeit
             mySelect.CommandText = "update t4_Beleg_TZ set " & str_UString & "where t4_ID = " & dbl_Tab_ID(iX)
             DB_Execute()
             RecGes += 1

@@ -417,7 +417,7 @@ Class Cls_02_DB_Beleg
             mySelect.CommandText = "select * from " & tx_Tab(int_TabInd, 5) & str_Where1
             Dim dataReader As OleDb.OleDbDataReader = mySelect.ExecuteReader
             Dim rec As Integer = 0
-            Dim r_ID, r_T_ID, r_Aussch, r_Feld As Integer
+            Dim r_ID, r_T_ID, r_Feld As Integer
             Do While dataReader.Read()
                 r_ID = dataReader.Item(0)
                 r_T_ID = dataReader.Item(1)        'beleg ID als work-Schl

@@ -73,7 +73,6 @@ Friend Class Cls_02_DB_Mask
     ''' 4 get type 2.
     ''' </summary>
     Public Shared Sub Mask_to_Fields()
-        Dim int_MD01 As Integer
 
         With FormTZ
             str_MdBez = .tx_9_Name.Text

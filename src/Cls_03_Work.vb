@@ -19,9 +19,7 @@ Public Class Cls_03_Work
         i01 = FileList.Count()
         '
         Dim int_i1, int_i3, int_i4, int_i9, int_i2 As Integer
-        Dim int_k1 As Integer
         Dim str_GO As String
-        Dim str_hlp As String = ""
         Dim str_D() As String
         ReDim str_D(4)
         '

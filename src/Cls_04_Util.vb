@@ -189,11 +189,8 @@ Friend Class Cls_04_Util
                 .gbx_Double.Visible = b_Funk
                 .pBX_1_TZ.Visible = b_Falsch
                 .gbx_1_PicBlaett.Visible = b_Falsch
-                Dim str_Mel As String = "Datensatz bereits vorhanden - soll trotzdem Übernahme erfolgen?"
-                Dim str_Head As String = "Dublette"
                 ' DefaultButton2 makes No the default, so pressing Enter declines the takeover.
-                Dim msgStyle As MsgBoxStyle = MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2
-                Dim msgResult As MsgBoxResult = MsgBox(str_Mel, msgStyle, str_Head)
+                Dim msgResult As MsgBoxResult = MsgBox("Datensatz bereits vorhanden - soll trotzdem Übernahme erfolgen?", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, "Dublette")
                 If msgResult = MsgBoxResult.Yes Then int_Merk_Dup = 1
                 If msgResult = MsgBoxResult.No Then
                     int_Merk_Dup = 0

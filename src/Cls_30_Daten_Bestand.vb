@@ -130,8 +130,6 @@ Public Class Cls_30_Daten_Bestand
     ''' </summary>
     Public Shared Sub DB_StrukturBS_Fuellen()
 
-        Dim int_Dummy As Integer = 0
-
         With FormTZ
             str_DBB42 = ""
             str_DBB42 = str_DBB42 + "values ('"
@@ -139,7 +137,7 @@ Public Class Cls_30_Daten_Bestand
             str_DBB42 = str_DBB42 + Replace(FormTZ.tx_2_Kurz.Text, "'", "''") + "', '"
             str_DBB42 = str_DBB42 + Replace(FormTZ.tx_2_Lang.Text, "'", "''") + "', '"
 
-            str_DBB42 = str_DBB42 + int_Dummy.ToString + "')"
+            str_DBB42 = str_DBB42 + "0')"
 
         End With
 

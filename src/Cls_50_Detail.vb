@@ -329,7 +329,6 @@ Class Cls_50_Detail
     ''' </summary>
     Public Shared Sub Filter_Where()
         Dim ptr_Filter_num As Integer = 0
-        Dim ptr_Filter_alpha As String = ""
 
         ' Starts a fresh clause and clears str_Where1, str_Search2 and str_Order, so no part of an
         ' earlier search carries over.

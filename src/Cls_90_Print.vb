@@ -105,16 +105,14 @@ Class Cls_90_Print
         rectf2 = New Rectangle(pr_B2 + 10, pr_OR, pr_BX - 5, pr_PP - pr_OR - 5)
 
         If int_Pic(1) = 1 Then
-            Dim Bild As Image = img_Help(1)
-            gr.DrawImage(Bild, rectf1)
+            gr.DrawImage(img_Help(1), rectf1)
             ' The frame is moved one unit up and left so it lies around the picture.
             rectf1 = New Rectangle(rectf1.X - 1, rectf1.Y - 1, rectf1.Width + 1, rectf1.Height + 1)
             gr.DrawRectangle(Pens.Black, rectf1)
         End If
 
         If int_Pic(2) = 1 Then
-            Dim Bild As Image = img_Help(2)
-            gr.DrawImage(Bild, rectf2)
+            gr.DrawImage(img_Help(2), rectf2)
             rectf2 = New Rectangle(rectf2.X - 1, rectf2.Y - 1, rectf2.Width + 1, rectf2.Height + 1)
             gr.DrawRectangle(Pens.Black, rectf2)
         End If

@@ -394,9 +394,8 @@ Partial Public Class FormTZ
     End Function
 
     Private Sub bt_12_Aktuell_Click(sender As Object, e As EventArgs) Handles bt_12_Aktuell.Click
-        Dim str_Best As String = str_ID
-        Bestand_Zaehlen(CInt(str_Best))
-        Bestand_Zeigen(str_Best)
+        Bestand_Zaehlen(CInt(str_ID))
+        Bestand_Zeigen(str_ID)
     End Sub
 
     Private Sub bt_12_Check_Click(sender As Object, e As EventArgs) Handles bt_12_Check.Click
@@ -525,11 +524,10 @@ Partial Public Class FormTZ
     ''' </summary>
     Private Sub dgv_Sorted(sender As Object, e As EventArgs) Handles dgv.Sorted
         myDataView.Sort = CType(CType(BindingContext(dgv.DataSource, dgv.DataMember), CurrencyManager).List, DataView).Sort
-        Dim b_Ab As Boolean = myDataView.Sort.EndsWith("DESC")
         For i As Integer = 1 To 13
             If tx_Sort(i, 0) = dgv.SortedColumn.Name Then str_Sort = tx_Sort(i, 1)
         Next
-        Stat_Sort.Text = "Sort: " + str_Sort + "  " + If(b_Ab, str_PDown, str_PUp)
+        Stat_Sort.Text = "Sort: " + str_Sort + "  " + If(myDataView.Sort.EndsWith("DESC"), str_PDown, str_PUp)
     End Sub
 
     Private Sub bt_0_Excel_Click(sender As Object, e As EventArgs) Handles bt_0_Excel.Click
