@@ -144,7 +144,7 @@ Class Cls_90_Print
 
     Public Shared Sub Print_Kopf()
         tx_Kopf01 = str_Prog_Titel
-        If int_Reg = 2 Then
+        If int_Reg = int_Reg_Bestand Then
             tx_Kopf01 = str_Prog_SubTitel
         End If
 
