@@ -615,7 +615,7 @@ Class Cls_02_DB
         '*** Hiermit durchlaufe ich die Spaltennamen im Schema der Tabelle *** 
 
         For Each NewDataColumn As DataColumn In dt_Schema.Columns
-            str_Fld = NewDataColumn.ColumnName.ToString
+            str_Fld = NewDataColumn.ColumnName
             If str_Fld = "t4_Sammel" Then
                 int_Merk = 1
             End If
@@ -685,7 +685,7 @@ Class Cls_02_DB
         '*** Hiermit durchlaufe ich die Spaltennamen im Schema der Tabelle *** 
 
         For Each NewDataColumn As DataColumn In dt_Schema.Columns
-            str_Fld = NewDataColumn.ColumnName.ToString
+            str_Fld = NewDataColumn.ColumnName
             If str_Fld = "a0_Monitor" Then
                 int_Merk = 1
             End If
@@ -794,7 +794,7 @@ Class Cls_02_DB
         '*** Hiermit durchlaufe ich die Spaltennamen im Schema der Tabelle *** 
 
         For Each NewDataColumn As DataColumn In dt_Schema.Columns
-            str_Fld = NewDataColumn.ColumnName.ToString
+            str_Fld = NewDataColumn.ColumnName
             If str_Fld = "a0_MerkUpdate" Then
                 int_Merk = 1
             End If
@@ -811,7 +811,7 @@ Class Cls_02_DB
         int_Merk = 0
 
         For Each NewDataColumn As DataColumn In dt_Schema.Columns
-            str_Fld = NewDataColumn.ColumnName.ToString
+            str_Fld = NewDataColumn.ColumnName
             If str_Fld = "a0_Monitor" Then
                 int_Merk = 1
             End If
@@ -828,7 +828,7 @@ Class Cls_02_DB
         int_Merk = 0
 
         For Each NewDataColumn As DataColumn In dt_Schema.Columns
-            str_Fld = NewDataColumn.ColumnName.ToString
+            str_Fld = NewDataColumn.ColumnName
             If str_Fld = "a0_Mon_PX" Then
                 int_Merk = 1
             End If
@@ -845,7 +845,7 @@ Class Cls_02_DB
         int_Merk = 0
 
         For Each NewDataColumn As DataColumn In dt_Schema.Columns
-            str_Fld = NewDataColumn.ColumnName.ToString
+            str_Fld = NewDataColumn.ColumnName
             If str_Fld = "a0_Mon_PY" Then
                 int_Merk = 1
             End If
@@ -862,7 +862,7 @@ Class Cls_02_DB
         int_Merk = 0
 
         For Each NewDataColumn As DataColumn In dt_Schema.Columns
-            str_Fld = NewDataColumn.ColumnName.ToString
+            str_Fld = NewDataColumn.ColumnName
             If str_Fld = "a0_Res1_Int" Then
                 int_Merk = 1
             End If
@@ -879,7 +879,7 @@ Class Cls_02_DB
         int_Merk = 0
 
         For Each NewDataColumn As DataColumn In dt_Schema.Columns
-            str_Fld = NewDataColumn.ColumnName.ToString
+            str_Fld = NewDataColumn.ColumnName
             If str_Fld = "a0_Res2_Int" Then
                 int_Merk = 1
             End If
@@ -896,7 +896,7 @@ Class Cls_02_DB
         int_Merk = 0
 
         For Each NewDataColumn As DataColumn In dt_Schema.Columns
-            str_Fld = NewDataColumn.ColumnName.ToString
+            str_Fld = NewDataColumn.ColumnName
             If str_Fld = "a0_Demo_Anz" Then
                 int_Merk = 1
             End If
