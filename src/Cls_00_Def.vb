@@ -229,7 +229,7 @@ Friend Class Cls_00_Def
     Public Shared int_Reg21 As Integer = 0
     Public Shared int_DBTyp As Integer = 0
     Public Shared int_VerarbTyp As Integer = 0
-    Public Shared int_i6 As Integer = 0
+    Public Shared int_Max_BKZ2 As Integer = 0
     Public Shared str_OldY1 As String = ""
     Public Shared str_OldY2 As String = ""
     Public Shared str_OldM1 As String = ""

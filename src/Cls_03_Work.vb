@@ -237,7 +237,7 @@ Public Class Cls_03_Work
                 ' Namensdecodierung gelungen ? - dann defaults Mahnung senden
                 '
                 TabPosMaskBeleg()
-                int_i6 = -1
+                int_Max_BKZ2 = -1
                 DB_Einzel()
                 If int_Find_Dup > 0 Then
                     ' 99 is set before Dublette runs, so a value of 98 afterwards can only come

@@ -471,22 +471,22 @@ Class Cls_20_View_Beleg
         mySelect.Connection = Con
         mySelect.CommandText = "select * from " + tx_Tab(1, 5) 'T5-Reader
         NumRecords = GetNumberOfRecordsTyp(Con, tx_Tab(1, 5), str_Where)
-        ' int_i6 is the highest array index, not the count: -1 when there are no links, 2 for
+        ' int_Max_BKZ2 is the highest array index, not the count: -1 when there are no links, 2 for
         ' three links. With no links the arrays are still re-dimensioned to one element.
         ' int_AnzBestPos holds the same upper index.
         If NumRecords = 0 Then
             ReDim lg_ID(NumRecords)
             ReDim tx_BKZ2(NumRecords)
             ReDim int_BKZ2(NumRecords)
-            int_i6 = -1 'innitialisieren
+            int_Max_BKZ2 = -1 'innitialisieren
             int_AnzBestPos = -1
             tx_Bestand = ""
         Else
-            int_i6 = NumRecords - 1
-            int_AnzBestPos = int_i6
-            ReDim lg_ID(int_i6)
-            ReDim tx_BKZ2(int_i6)
-            ReDim int_BKZ2(int_i6)
+            int_Max_BKZ2 = NumRecords - 1
+            int_AnzBestPos = int_Max_BKZ2
+            ReDim lg_ID(int_Max_BKZ2)
+            ReDim tx_BKZ2(int_Max_BKZ2)
+            ReDim int_BKZ2(int_Max_BKZ2)
 
             str_Where = " where r4_FK_t4 = " + str_ID
             mySelect.CommandText = "select * from " + tx_Tab(1, 5) + str_Where 'T5-Reader - Parent/Kind
@@ -503,7 +503,7 @@ Class Cls_20_View_Beleg
             myReader.Close()
             '--t4-Reader (Bücher oder Zeitungen)
             tx_Bestand = "Bestand: "
-            For i0 As Integer = 0 To int_i6
+            For i0 As Integer = 0 To int_Max_BKZ2
                 str_Where = " where b4_ID = " + lg_ID(i0).ToString
                 mySelect.CommandText = "select * from " + tx_Tab(1, 4) + str_Where ' T4-DS einlesen - Bestand / Parent
                 myReader = mySelect.ExecuteReader

@@ -23,7 +23,7 @@ Public Class Cls_30_Daten_Beleg
 
     ' -1 makes DatensatzBeleg_BestKZ skip its scan of tx_BKZ2, so for a new record the relation is
     ' added whenever tx_Def_BKZ is set.
-    int_i6 = -1
+    int_Max_BKZ2 = -1
 
     ' The duplicate lookup runs only when int_Men2 is 1.
     If int_Men2 = 1 Then
@@ -84,8 +84,8 @@ Public Class Cls_30_Daten_Beleg
 
     If tx_Def_BKZ <> "" Then
       ' versuchen tx_Def_BKZ zu finden
-      If int_i6 > -1 Then
-        For k = 0 To int_i6
+      If int_Max_BKZ2 > -1 Then
+        For k = 0 To int_Max_BKZ2
           If tx_Def_BKZ = tx_BKZ2(k) Then Exit Sub
         Next
       End If
