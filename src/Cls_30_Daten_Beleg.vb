@@ -285,11 +285,6 @@ Public Class Cls_30_Daten_Beleg
     Dim int_TT As Integer
     Dim int_Feb As Integer = 28
 
-    Dim str_AS As String
-    Dim str_AT As String
-    Dim str_AI As MsgBoxStyle
-    Dim str_AU As MsgBoxResult
-
     int_YY = 0
     int_MM = 0
     int_TT = 0
@@ -510,13 +505,9 @@ Public Class Cls_30_Daten_Beleg
       If .tx_1_GOrt.Text = "" Then
         .tx_1_GOrt.Focus()
         int_Merk_Plausi = 1
-        str_AS = "Eingabe Geburtsort fehlt - soll Standard (o.O.) übernommen werden"
-        str_AT = "Plausibilität Geburtsort"
         ' DefaultButton2 makes No the default, so pressing Enter keeps the error and returns; Yes
         ' stores "o.O." and clears the flag so checking carries on.
-        str_AI = MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2
-        str_AU = MsgBox(str_AS, str_AI, str_AT)
-        If str_AU = MsgBoxResult.Yes Then
+        If MsgBox("Eingabe Geburtsort fehlt - soll Standard (o.O.) übernommen werden", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, "Plausibilität Geburtsort") = MsgBoxResult.Yes Then
           .tx_1_GOrt.Text = "o.O."
           int_Merk_Plausi = 0
         Else : Exit Sub
@@ -526,11 +517,7 @@ Public Class Cls_30_Daten_Beleg
       If .tx_1_SOrt.Text = "" Then
         .tx_1_SOrt.Focus()
         int_Merk_Plausi = 1
-        str_AS = "Eingabe Sterbeort fehlt - soll Standard (o.O.) übernommen werden"
-        str_AT = "Plausibilität Sterbeort"
-        str_AI = MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2
-        str_AU = MsgBox(str_AS, str_AI, str_AT)
-        If str_AU = MsgBoxResult.Yes Then
+        If MsgBox("Eingabe Sterbeort fehlt - soll Standard (o.O.) übernommen werden", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, "Plausibilität Sterbeort") = MsgBoxResult.Yes Then
           .tx_1_SOrt.Text = "o.O."
           int_Merk_Plausi = 0
         Else : Exit Sub
@@ -697,11 +684,7 @@ Public Class Cls_30_Daten_Beleg
       If .tx_1_Druck.Text = "" Then
         .tx_1_Druck.Focus()
         int_Merk_Plausi = 1
-        str_AS = "Eingabe Druckerei fehlt - soll Standard (k.A.) übernommen werden"
-        str_AT = "Plausibilität Druckerei"
-        str_AI = MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2
-        str_AU = MsgBox(str_AS, str_AI, str_AT)
-        If str_AU = MsgBoxResult.Yes Then
+        If MsgBox("Eingabe Druckerei fehlt - soll Standard (k.A.) übernommen werden", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, "Plausibilität Druckerei") = MsgBoxResult.Yes Then
           .tx_1_Druck.Text = "k.A."
           int_Merk_Plausi = 0
         Else : Exit Sub

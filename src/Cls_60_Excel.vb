@@ -54,17 +54,9 @@ Public Class Cls_60_Excel
             Exit Sub
         End If
 
-        Dim response As MsgBoxResult
-        Dim msg, title As String
-        Dim style As MsgBoxStyle
-
         ' Confirmation is asked only when the count equals dbl_Anz_t4. The default answer is No.
         If NumRecords = dbl_Anz_t4 Then
-            msg = "Soll wirklich der Gesamtbestand (" + NumRecords.ToString + ") exportiert werden?"
-            style = MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.DefaultButton2
-            title = "Excel-Export"
-            response = MsgBox(msg, style, title)
-            If response = MsgBoxResult.No Then
+            If MsgBox("Soll wirklich der Gesamtbestand (" + NumRecords.ToString + ") exportiert werden?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.DefaultButton2, "Excel-Export") = MsgBoxResult.No Then
                 Exit Sub
             End If
         End If
