@@ -8,12 +8,18 @@ Public Class Workspace_Test
 
     ''' <summary>
     ''' Workspace with the scans str_Name of Work. Mono's file dialog cannot be worked from the
-    ''' test's thread, so it is left with Cancel and the files are handed on as it would.
+    ''' test's thread, so it is left with Cancel and the files are handed on as it would. It sees
+    ''' an empty Work: closed while it draws thumbnails of the scans, Mono's dialog can hang.
     ''' </summary>
     Private Shared Sub Einlesen(f As FormTZ, ParamArray str_Name() As String)
+        Dim str_Work As String = Path.Combine(Ordner, "Work")
+        Directory.Move(str_Work, str_Work & "_")
+        Directory.CreateDirectory(str_Work)
         Dialog_Abbrechen = True
         f.bt_M_Work.PerformClick()
         Dialog_Abbrechen = False
+        Directory.Delete(str_Work)
+        Directory.Move(str_Work & "_", str_Work)
         FileList = str_Name.Select(Function(d) Datei("Work", d).Replace("/", "\")).ToArray()
         Cls_03_Work.Work_Beleg()
     End Sub
